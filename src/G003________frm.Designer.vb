@@ -1,0 +1,352 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class G003_左右_支架型三frm
+    Inherits SeltaRia.frmBase
+
+    'Form 覆寫 Dispose 以清除元件清單。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    '為 Windows Form 設計工具的必要項
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下為 Windows Form 設計工具所需的程序
+    '可以使用 Windows Form 設計工具進行修改。
+    '請不要使用程式碼編輯器進行修改。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(G003_左右_支架型三frm))
+    Me.TexPaperDepthA = New System.Windows.Forms.TextBox
+    Me.RadioButtonA4 = New System.Windows.Forms.RadioButton
+    Me.RadioButtonA3A = New System.Windows.Forms.RadioButton
+    Me.RadioButtonA2A = New System.Windows.Forms.RadioButton
+    Me.RadioButtonA1A = New System.Windows.Forms.RadioButton
+    Me.GroupBox3 = New System.Windows.Forms.GroupBox
+    Me.TextBox3 = New System.Windows.Forms.TextBox
+    Me.TextBox2 = New System.Windows.Forms.TextBox
+    Me.TextBox1 = New System.Windows.Forms.TextBox
+    Me.Label18 = New System.Windows.Forms.Label
+    Me.Label19 = New System.Windows.Forms.Label
+    Me.Label20 = New System.Windows.Forms.Label
+    Me.Label21 = New System.Windows.Forms.Label
+    Me.Label22 = New System.Windows.Forms.Label
+    Me.Label23 = New System.Windows.Forms.Label
+    Me.GroupBox5 = New System.Windows.Forms.GroupBox
+    Me.Label1x = New System.Windows.Forms.Label
+    Me.TextBox5 = New System.Windows.Forms.TextBox
+    Me.TextBox6 = New System.Windows.Forms.TextBox
+    Me.TextBox7 = New System.Windows.Forms.TextBox
+    Me.Label2 = New System.Windows.Forms.Label
+    Me.Label3 = New System.Windows.Forms.Label
+    Me.Label4 = New System.Windows.Forms.Label
+    Me.Label5 = New System.Windows.Forms.Label
+    Me.Label6 = New System.Windows.Forms.Label
+    Me.LabelX1 = New System.Windows.Forms.Label
+    Me.GroupBox3.SuspendLayout()
+    Me.GroupBox5.SuspendLayout()
+    Me.SuspendLayout()
+    '
+    'TexPaperDepthA
+    '
+    Me.TexPaperDepthA.AccessibleDescription = Nothing
+    Me.TexPaperDepthA.AccessibleName = Nothing
+    resources.ApplyResources(Me.TexPaperDepthA, "TexPaperDepthA")
+    Me.TexPaperDepthA.BackgroundImage = Nothing
+    Me.TexPaperDepthA.Font = Nothing
+    Me.TexPaperDepthA.Name = "TexPaperDepthA"
+    '
+    'RadioButtonA4
+    '
+    Me.RadioButtonA4.AccessibleDescription = Nothing
+    Me.RadioButtonA4.AccessibleName = Nothing
+    resources.ApplyResources(Me.RadioButtonA4, "RadioButtonA4")
+    Me.RadioButtonA4.BackgroundImage = Nothing
+    Me.RadioButtonA4.Font = Nothing
+    Me.RadioButtonA4.Name = "RadioButtonA4"
+    Me.RadioButtonA4.UseVisualStyleBackColor = True
+    '
+    'RadioButtonA3A
+    '
+    Me.RadioButtonA3A.AccessibleDescription = Nothing
+    Me.RadioButtonA3A.AccessibleName = Nothing
+    resources.ApplyResources(Me.RadioButtonA3A, "RadioButtonA3")
+    Me.RadioButtonA3A.BackgroundImage = Nothing
+    Me.RadioButtonA3A.Font = Nothing
+    Me.RadioButtonA3A.Name = "RadioButtonA3"
+    Me.RadioButtonA3A.UseVisualStyleBackColor = True
+    '
+    'RadioButtonA2A
+    '
+    Me.RadioButtonA2A.AccessibleDescription = Nothing
+    Me.RadioButtonA2A.AccessibleName = Nothing
+    resources.ApplyResources(Me.RadioButtonA2A, "RadioButtonA2")
+    Me.RadioButtonA2A.BackgroundImage = Nothing
+    Me.RadioButtonA2A.Font = Nothing
+    Me.RadioButtonA2A.Name = "RadioButtonA2"
+    Me.RadioButtonA2A.UseVisualStyleBackColor = True
+    '
+    'RadioButtonA1A
+    '
+    Me.RadioButtonA1A.AccessibleDescription = Nothing
+    Me.RadioButtonA1A.AccessibleName = Nothing
+    resources.ApplyResources(Me.RadioButtonA1A, "RadioButtonA1")
+    Me.RadioButtonA1A.BackgroundImage = Nothing
+    Me.RadioButtonA1A.Checked = True
+    Me.RadioButtonA1A.Font = Nothing
+    Me.RadioButtonA1A.Name = "RadioButtonA1"
+    Me.RadioButtonA1A.TabStop = True
+    Me.RadioButtonA1A.UseVisualStyleBackColor = True
+    '
+    'GroupBox3
+    '
+    Me.GroupBox3.AccessibleDescription = Nothing
+    Me.GroupBox3.AccessibleName = Nothing
+    resources.ApplyResources(Me.GroupBox3, "GroupBox3")
+    Me.GroupBox3.BackgroundImage = Nothing
+    Me.GroupBox3.Controls.Add(Me.TextBox3)
+    Me.GroupBox3.Controls.Add(Me.TextBox2)
+    Me.GroupBox3.Controls.Add(Me.TextBox1)
+    Me.GroupBox3.Controls.Add(Me.Label18)
+    Me.GroupBox3.Controls.Add(Me.Label19)
+    Me.GroupBox3.Controls.Add(Me.Label20)
+    Me.GroupBox3.Controls.Add(Me.Label21)
+    Me.GroupBox3.Controls.Add(Me.Label22)
+    Me.GroupBox3.Controls.Add(Me.Label23)
+    Me.GroupBox3.Font = Nothing
+    Me.GroupBox3.Name = "GroupBox3"
+    Me.GroupBox3.TabStop = False
+    '
+    'TextBox3
+    '
+    Me.TextBox3.AccessibleDescription = Nothing
+    Me.TextBox3.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox3, "TextBox3")
+    Me.TextBox3.BackgroundImage = Nothing
+    Me.TextBox3.Font = Nothing
+    Me.TextBox3.Name = "TextBox3"
+    '
+    'TextBox2
+    '
+    Me.TextBox2.AccessibleDescription = Nothing
+    Me.TextBox2.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox2, "TextBox2")
+    Me.TextBox2.BackgroundImage = Nothing
+    Me.TextBox2.Font = Nothing
+    Me.TextBox2.Name = "TextBox2"
+    '
+    'TextBox1
+    '
+    Me.TextBox1.AccessibleDescription = Nothing
+    Me.TextBox1.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox1, "TextBox1")
+    Me.TextBox1.BackColor = System.Drawing.SystemColors.Window
+    Me.TextBox1.BackgroundImage = Nothing
+    Me.TextBox1.Font = Nothing
+    Me.TextBox1.Name = "TextBox1"
+    '
+    'Label18
+    '
+    Me.Label18.AccessibleDescription = Nothing
+    Me.Label18.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label18, "Label18")
+    Me.Label18.Font = Nothing
+    Me.Label18.Name = "Label18"
+    '
+    'Label19
+    '
+    Me.Label19.AccessibleDescription = Nothing
+    Me.Label19.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label19, "Label19")
+    Me.Label19.Font = Nothing
+    Me.Label19.Name = "Label19"
+    '
+    'Label20
+    '
+    Me.Label20.AccessibleDescription = Nothing
+    Me.Label20.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label20, "Label20")
+    Me.Label20.Font = Nothing
+    Me.Label20.Name = "Label20"
+    '
+    'Label21
+    '
+    Me.Label21.AccessibleDescription = Nothing
+    Me.Label21.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label21, "Label21")
+    Me.Label21.Font = Nothing
+    Me.Label21.Name = "Label21"
+    '
+    'Label22
+    '
+    Me.Label22.AccessibleDescription = Nothing
+    Me.Label22.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label22, "Label22")
+    Me.Label22.Font = Nothing
+    Me.Label22.Name = "Label22"
+    '
+    'Label23
+    '
+    Me.Label23.AccessibleDescription = Nothing
+    Me.Label23.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label23, "Label23")
+    Me.Label23.Font = Nothing
+    Me.Label23.Name = "Label23"
+    '
+    'GroupBox5
+    '
+    Me.GroupBox5.AccessibleDescription = Nothing
+    Me.GroupBox5.AccessibleName = Nothing
+    resources.ApplyResources(Me.GroupBox5, "GroupBox5")
+    Me.GroupBox5.BackgroundImage = Nothing
+    Me.GroupBox5.Controls.Add(Me.Label1x)
+    Me.GroupBox5.Controls.Add(Me.TextBox5)
+    Me.GroupBox5.Controls.Add(Me.TextBox6)
+    Me.GroupBox5.Controls.Add(Me.TextBox7)
+    Me.GroupBox5.Controls.Add(Me.Label2)
+    Me.GroupBox5.Controls.Add(Me.Label3)
+    Me.GroupBox5.Controls.Add(Me.Label4)
+    Me.GroupBox5.Controls.Add(Me.Label5)
+    Me.GroupBox5.Controls.Add(Me.Label6)
+    Me.GroupBox5.Font = Nothing
+    Me.GroupBox5.Name = "GroupBox5"
+    Me.GroupBox5.TabStop = False
+    '
+    'Label1x
+    '
+    Me.Label1x.AccessibleDescription = Nothing
+    Me.Label1x.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label1x, "Label1x")
+    Me.Label1x.Font = Nothing
+    Me.Label1x.Name = "Label1x"
+    '
+    'TextBox5
+    '
+    Me.TextBox5.AccessibleDescription = Nothing
+    Me.TextBox5.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox5, "TextBox5")
+    Me.TextBox5.BackgroundImage = Nothing
+    Me.TextBox5.Font = Nothing
+    Me.TextBox5.Name = "TextBox5"
+    '
+    'TextBox6
+    '
+    Me.TextBox6.AccessibleDescription = Nothing
+    Me.TextBox6.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox6, "TextBox6")
+    Me.TextBox6.BackgroundImage = Nothing
+    Me.TextBox6.Font = Nothing
+    Me.TextBox6.Name = "TextBox6"
+    '
+    'TextBox7
+    '
+    Me.TextBox7.AccessibleDescription = Nothing
+    Me.TextBox7.AccessibleName = Nothing
+    resources.ApplyResources(Me.TextBox7, "TextBox7")
+    Me.TextBox7.BackColor = System.Drawing.SystemColors.Window
+    Me.TextBox7.BackgroundImage = Nothing
+    Me.TextBox7.Font = Nothing
+    Me.TextBox7.Name = "TextBox7"
+    '
+    'Label2
+    '
+    Me.Label2.AccessibleDescription = Nothing
+    Me.Label2.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label2, "Label2")
+    Me.Label2.Font = Nothing
+    Me.Label2.Name = "Label2"
+    '
+    'Label3
+    '
+    Me.Label3.AccessibleDescription = Nothing
+    Me.Label3.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label3, "Label3")
+    Me.Label3.Font = Nothing
+    Me.Label3.Name = "Label3"
+    '
+    'Label4
+    '
+    Me.Label4.AccessibleDescription = Nothing
+    Me.Label4.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label4, "Label4")
+    Me.Label4.Font = Nothing
+    Me.Label4.Name = "Label4"
+    '
+    'Label5
+    '
+    Me.Label5.AccessibleDescription = Nothing
+    Me.Label5.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label5, "Label5")
+    Me.Label5.Font = Nothing
+    Me.Label5.Name = "Label5"
+    '
+    'Label6
+    '
+    Me.Label6.AccessibleDescription = Nothing
+    Me.Label6.AccessibleName = Nothing
+    resources.ApplyResources(Me.Label6, "Label6")
+    Me.Label6.Font = Nothing
+    Me.Label6.Name = "Label6"
+    '
+    'LabelX1
+    '
+    Me.LabelX1.AccessibleDescription = Nothing
+    Me.LabelX1.AccessibleName = Nothing
+    resources.ApplyResources(Me.LabelX1, "LabelX1")
+    Me.LabelX1.Font = Nothing
+    Me.LabelX1.Name = "LabelX1"
+    '
+    'G003_左右_支架型三frm
+    '
+    Me.AccessibleDescription = Nothing
+    Me.AccessibleName = Nothing
+    resources.ApplyResources(Me, "$this")
+    Me.BackgroundImage = Nothing
+    Me.Controls.Add(Me.GroupBox3)
+    Me.Controls.Add(Me.GroupBox5)
+    Me.Font = Nothing
+    Me.Name = "G003_左右_支架型三frm"
+    Me.Controls.SetChildIndex(Me.GroupBox5, 0)
+    Me.Controls.SetChildIndex(Me.GroupBox3, 0)
+    Me.GroupBox3.ResumeLayout(False)
+    Me.GroupBox3.PerformLayout()
+    Me.GroupBox5.ResumeLayout(False)
+    Me.GroupBox5.PerformLayout()
+    Me.ResumeLayout(False)
+    Me.PerformLayout()
+
+  End Sub
+  Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+  Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+  Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+  Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+  Friend WithEvents Label18 As System.Windows.Forms.Label
+  Friend WithEvents Label19 As System.Windows.Forms.Label
+  Friend WithEvents Label20 As System.Windows.Forms.Label
+  Friend WithEvents Label21 As System.Windows.Forms.Label
+  Friend WithEvents Label22 As System.Windows.Forms.Label
+  Friend WithEvents Label23 As System.Windows.Forms.Label
+  Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+  Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+  Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+  Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+  Friend WithEvents Label2 As System.Windows.Forms.Label
+  Friend WithEvents Label3 As System.Windows.Forms.Label
+  Friend WithEvents Label4 As System.Windows.Forms.Label
+  Friend WithEvents Label5 As System.Windows.Forms.Label
+  Friend WithEvents Label6 As System.Windows.Forms.Label
+  Friend WithEvents TexPaperDepthA As System.Windows.Forms.TextBox
+  Friend WithEvents LabelX1 As System.Windows.Forms.Label
+  Friend WithEvents Label1x As System.Windows.Forms.Label
+  Friend WithEvents RadioButtonA4AD As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA3B As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA2C As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA1D As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA4 As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA3D As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA2D As System.Windows.Forms.RadioButton
+  Friend WithEvents RadioButtonA1DD As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,296 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class OA007_Frm_CD上下標
+    Inherits SeltaRia.frmBase
+
+    'Form 覆寫 Dispose 以清除元件清單。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    '為 Windows Form 設計工具的必要項
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下為 Windows Form 設計工具所需的程序
+    '可以使用 Windows Form 設計工具進行修改。
+    '請不要使用程式碼編輯器進行修改。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(OA007_Frm_CD上下標))
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.CheckBox7 = New System.Windows.Forms.CheckBox
+        Me.TextBox4 = New System.Windows.Forms.TextBox
+        Me.TextBox5 = New System.Windows.Forms.TextBox
+        Me.TextBox6 = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.CheckBox6 = New System.Windows.Forms.CheckBox
+        Me.CheckBox5 = New System.Windows.Forms.CheckBox
+        Me.TextBox2 = New System.Windows.Forms.TextBox
+        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'RadioButtonA3A
+        '
+        Me.RadioButtonA3A.AccessibleDescription = Nothing
+        Me.RadioButtonA3A.AccessibleName = Nothing
+        resources.ApplyResources(Me.RadioButtonA3A, "RadioButtonA3A")
+        Me.RadioButtonA3A.BackgroundImage = Nothing
+        Me.RadioButtonA3A.Font = Nothing
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.AccessibleDescription = Nothing
+        Me.GroupBox1.AccessibleName = Nothing
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
+        Me.GroupBox1.BackgroundImage = Nothing
+        Me.GroupBox1.Controls.Add(Me.CheckBox7)
+        Me.GroupBox1.Controls.Add(Me.TextBox4)
+        Me.GroupBox1.Controls.Add(Me.TextBox5)
+        Me.GroupBox1.Controls.Add(Me.TextBox6)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label6)
+        Me.GroupBox1.Controls.Add(Me.Label8)
+        Me.GroupBox1.Font = Nothing
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.TabStop = False
+        '
+        'CheckBox7
+        '
+        Me.CheckBox7.AccessibleDescription = Nothing
+        Me.CheckBox7.AccessibleName = Nothing
+        resources.ApplyResources(Me.CheckBox7, "CheckBox7")
+        Me.CheckBox7.BackgroundImage = Nothing
+        Me.CheckBox7.Checked = True
+        Me.CheckBox7.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox7.Font = Nothing
+        Me.CheckBox7.Name = "CheckBox7"
+        Me.CheckBox7.UseVisualStyleBackColor = True
+        '
+        'TextBox4
+        '
+        Me.TextBox4.AccessibleDescription = Nothing
+        Me.TextBox4.AccessibleName = Nothing
+        resources.ApplyResources(Me.TextBox4, "TextBox4")
+        Me.TextBox4.BackgroundImage = Nothing
+        Me.TextBox4.Font = Nothing
+        Me.TextBox4.Name = "TextBox4"
+        '
+        'TextBox5
+        '
+        Me.TextBox5.AccessibleDescription = Nothing
+        Me.TextBox5.AccessibleName = Nothing
+        resources.ApplyResources(Me.TextBox5, "TextBox5")
+        Me.TextBox5.BackgroundImage = Nothing
+        Me.TextBox5.Font = Nothing
+        Me.TextBox5.Name = "TextBox5"
+        '
+        'TextBox6
+        '
+        Me.TextBox6.AccessibleDescription = Nothing
+        Me.TextBox6.AccessibleName = Nothing
+        resources.ApplyResources(Me.TextBox6, "TextBox6")
+        Me.TextBox6.BackColor = System.Drawing.SystemColors.Window
+        Me.TextBox6.BackgroundImage = Nothing
+        Me.TextBox6.Font = Nothing
+        Me.TextBox6.Name = "TextBox6"
+        '
+        'Label2
+        '
+        Me.Label2.AccessibleDescription = Nothing
+        Me.Label2.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.Font = Nothing
+        Me.Label2.Name = "Label2"
+        '
+        'Label3
+        '
+        Me.Label3.AccessibleDescription = Nothing
+        Me.Label3.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.Font = Nothing
+        Me.Label3.Name = "Label3"
+        '
+        'Label4
+        '
+        Me.Label4.AccessibleDescription = Nothing
+        Me.Label4.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label4, "Label4")
+        Me.Label4.Font = Nothing
+        Me.Label4.Name = "Label4"
+        '
+        'Label5
+        '
+        Me.Label5.AccessibleDescription = Nothing
+        Me.Label5.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.Font = Nothing
+        Me.Label5.Name = "Label5"
+        '
+        'Label6
+        '
+        Me.Label6.AccessibleDescription = Nothing
+        Me.Label6.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label6, "Label6")
+        Me.Label6.Font = Nothing
+        Me.Label6.Name = "Label6"
+        '
+        'Label8
+        '
+        Me.Label8.AccessibleDescription = Nothing
+        Me.Label8.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label8, "Label8")
+        Me.Label8.Font = Nothing
+        Me.Label8.Name = "Label8"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.AccessibleDescription = Nothing
+        Me.GroupBox3.AccessibleName = Nothing
+        resources.ApplyResources(Me.GroupBox3, "GroupBox3")
+        Me.GroupBox3.BackgroundImage = Nothing
+        Me.GroupBox3.Controls.Add(Me.CheckBox6)
+        Me.GroupBox3.Controls.Add(Me.CheckBox5)
+        Me.GroupBox3.Controls.Add(Me.TextBox2)
+        Me.GroupBox3.Controls.Add(Me.TextBox1)
+        Me.GroupBox3.Controls.Add(Me.Label19)
+        Me.GroupBox3.Controls.Add(Me.Label20)
+        Me.GroupBox3.Controls.Add(Me.Label21)
+        Me.GroupBox3.Controls.Add(Me.Label23)
+        Me.GroupBox3.Font = Nothing
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.TabStop = False
+        '
+        'CheckBox6
+        '
+        Me.CheckBox6.AccessibleDescription = Nothing
+        Me.CheckBox6.AccessibleName = Nothing
+        resources.ApplyResources(Me.CheckBox6, "CheckBox6")
+        Me.CheckBox6.BackgroundImage = Nothing
+        Me.CheckBox6.Checked = True
+        Me.CheckBox6.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox6.Font = Nothing
+        Me.CheckBox6.Name = "CheckBox6"
+        Me.CheckBox6.UseVisualStyleBackColor = True
+        '
+        'CheckBox5
+        '
+        Me.CheckBox5.AccessibleDescription = Nothing
+        Me.CheckBox5.AccessibleName = Nothing
+        resources.ApplyResources(Me.CheckBox5, "CheckBox5")
+        Me.CheckBox5.BackgroundImage = Nothing
+        Me.CheckBox5.Checked = True
+        Me.CheckBox5.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox5.Font = Nothing
+        Me.CheckBox5.Name = "CheckBox5"
+        Me.CheckBox5.UseVisualStyleBackColor = True
+        '
+        'TextBox2
+        '
+        Me.TextBox2.AccessibleDescription = Nothing
+        Me.TextBox2.AccessibleName = Nothing
+        resources.ApplyResources(Me.TextBox2, "TextBox2")
+        Me.TextBox2.BackgroundImage = Nothing
+        Me.TextBox2.Font = Nothing
+        Me.TextBox2.Name = "TextBox2"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.AccessibleDescription = Nothing
+        Me.TextBox1.AccessibleName = Nothing
+        resources.ApplyResources(Me.TextBox1, "TextBox1")
+        Me.TextBox1.BackColor = System.Drawing.SystemColors.Window
+        Me.TextBox1.BackgroundImage = Nothing
+        Me.TextBox1.Font = Nothing
+        Me.TextBox1.Name = "TextBox1"
+        '
+        'Label19
+        '
+        Me.Label19.AccessibleDescription = Nothing
+        Me.Label19.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label19, "Label19")
+        Me.Label19.Font = Nothing
+        Me.Label19.Name = "Label19"
+        '
+        'Label20
+        '
+        Me.Label20.AccessibleDescription = Nothing
+        Me.Label20.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label20, "Label20")
+        Me.Label20.Font = Nothing
+        Me.Label20.Name = "Label20"
+        '
+        'Label21
+        '
+        Me.Label21.AccessibleDescription = Nothing
+        Me.Label21.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label21, "Label21")
+        Me.Label21.Font = Nothing
+        Me.Label21.Name = "Label21"
+        '
+        'Label23
+        '
+        Me.Label23.AccessibleDescription = Nothing
+        Me.Label23.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label23, "Label23")
+        Me.Label23.Font = Nothing
+        Me.Label23.Name = "Label23"
+        '
+        'OA007_Frm_CD上下標
+        '
+        Me.AccessibleDescription = Nothing
+        Me.AccessibleName = Nothing
+        resources.ApplyResources(Me, "$this")
+        Me.BackgroundImage = Nothing
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Font = Nothing
+        Me.Name = "OA007_Frm_CD上下標"
+        Me.Controls.SetChildIndex(Me.GroupBox3, 0)
+        Me.Controls.SetChildIndex(Me.GroupBox1, 0)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+End Class
