@@ -1428,4 +1428,160 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
         End Select
 
     End Sub
+    ''' <summary>
+    ''' The arc of 標準圓弧 named by its corner: "左上" rises then turns right, "右上" turns right then
+    ''' falls, "左下" and "右下" run the other way round (LeftRadianNew's RL 0 to 3).
+    ''' </summary>
+    Public Sub 標準弧度(ByVal X As Single, ByVal Y As Single, ByVal R As Single, ByVal ContralSiez As Single, ByVal Corner As String, ByVal Direction As Short)
+        LeftRadianNew(X, Y, R, ContralSiez, Array.IndexOf({"左上", "右上", "左下", "右下"}, Corner), Direction)
+    End Sub
+    ''' <summary>
+    ''' A square tab W wide and H high from (X, Y), upward for UpDn 1 and downward for 0, appended
+    ''' to crv.
+    ''' </summary>
+    Public Sub 左右方形舌扣(ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal UpDn As Integer)
+        Dim LineX(5), LineY(5) As Single
+        Dim D As Single = If(UpDn = 1, 1, -1)
+        LineX(1) = X : LineY(1) = Y
+        LineX(2) = X : LineY(2) = Y + H * D
+        LineX(3) = X + W : LineY(3) = LineY(2)
+        LineX(4) = X + W : LineY(4) = Y
+        LineGO1(LineX, LineY, 1, 4, 0)
+    End Sub
+    ''' <summary>
+    ''' The slot that takes a tongue Tw wide: a cut centred on the edge SW long from (X, Y), its
+    ''' ends turned 0.1 toward the lid ("up" above the edge, "down" below). Appended to crv.
+    ''' </summary>
+    Public Sub ToungLineHolu1(ByVal X As Single, ByVal Y As Single, ByVal SW As Single, ByVal Tw As Single, ByVal UpDn As String)
+        Dim LineX(5), LineY(5) As Single
+        Dim D As Single = If(UpDn = "down", -1, 1)
+        LineX(1) = X + (SW - Tw) / 2 : LineY(1) = Y + 0.1 * D
+        LineX(2) = LineX(1) : LineY(2) = Y
+        LineX(3) = LineX(1) + Tw : LineY(3) = Y
+        LineX(4) = LineX(3) : LineY(4) = LineY(1)
+        LineGO1(LineX, LineY, 1, 4, 0)
+    End Sub
+    ''' <summary>
+    ''' The tuck lid of 標準上蓋 drawn upright: from (x, y) a side H high, the insert InsertSize deep
+    ''' and w wide with its far corners rounded, back down at x + w; UD 0 builds upward, any other
+    ''' value downward and to the left. The hinge crease (or, with a tongue slot Tw wide, the two
+    ''' creases beside the slot) goes to KX and KY, 1 and 2 (and 3 and 4). crv is returned.
+    ''' </summary>
+    Public Function UP_lid1(ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal H As Single, ByVal InsertSize As Single, ByVal Tw As Single, ByVal UD As Short, ByVal KX() As Single, ByVal KY() As Single) As Object
+        Dim LineX(20), LineY(20) As Single
+        Dim T1 As Single = Int(InsertSize / 3 * 2 * 10) / 10
+        Dim D As Single = If(UD = 0, 1, -1)
+        LineX(1) = x : LineY(1) = y
+        LineX(2) = x : LineY(2) = y + H * D
+        LineX(3) = x : LineY(3) = LineY(2) + (InsertSize - T1) * D
+        LineX(4) = x + T1 * D : LineY(4) = LineY(3) + T1 * D
+        LineX(5) = x + (w - T1) * D : LineY(5) = LineY(4)
+        LineX(6) = x + w * D : LineY(6) = LineY(3)
+        LineX(7) = LineX(6) : LineY(7) = LineY(2)
+        LineX(8) = LineX(6) : LineY(8) = y
+        ' The ticks sit 0.8 inside each end of the hinge and run B_Size back toward the box.
+        LineX(11) = LineX(2) : LineY(11) = LineY(2)
+        LineX(12) = x + 0.8 * D : LineY(12) = LineY(2)
+        LineX(13) = LineX(12) : LineY(13) = LineY(2) - SeltaRia1.B_Size * D
+        LineX(14) = LineX(7) : LineY(14) = LineY(7)
+        LineX(15) = LineX(7) - 0.8 * D : LineY(15) = LineY(7)
+        LineX(16) = LineX(15) : LineY(16) = LineY(13)
+        LineGO1(LineX, LineY, 1, 3, 0)
+        crv.CreateSubPath(LineX(3), LineY(3)).AppendCurveSegment2(LineX(4), LineY(4), LineX(3), LineY(4), LineX(4), LineY(4))
+        LineGO1(LineX, LineY, 4, 5, 0)
+        crv.CreateSubPath(LineX(5), LineY(5)).AppendCurveSegment2(LineX(6), LineY(6), LineX(6), LineY(5), LineX(6), LineY(6))
+        LineGO1(LineX, LineY, 6, 8, 0)
+        LineGO1(LineX, LineY, 11, 13, 0)
+        LineGO1(LineX, LineY, 14, 16, 0)
+        If Tw = 0 Then
+            KX(1) = LineX(12) : KY(1) = LineY(2) - 0.1 * D
+            KX(2) = LineX(15) : KY(2) = KY(1)
+        Else
+            ToungLineHolu1(If(D > 0, x, LineX(7)), LineY(2), w, Tw, If(D > 0, "up", "down"))
+            KX(1) = LineX(13) : KY(1) = LineY(13)
+            KX(2) = LineX(13) + (w - 1.6 - Tw) / 2 * D : KY(2) = LineY(13)
+            KX(3) = LineX(16) : KY(3) = LineY(16)
+            KX(4) = LineX(16) - (w - 1.6 - Tw) / 2 * D : KY(4) = LineY(16)
+        End If
+        Return crv
+    End Function
+    ''' <summary>
+    ''' Half of a butterfly hang hole round (X, Y): a wing W wide and H high, upward for UpDn 0 and
+    ''' downward for 1, appended to crv.
+    ''' </summary>
+    Public Sub Butterfly(ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal UpDn As Integer)
+        Dim D As Single = If(UpDn = 0, 1, -1)
+        With crv.CreateSubPath(X - W / 2, Y)
+            .AppendCurveSegment2(X, Y + H * D, X - W / 2, Y + H * D, X - W / 4, Y + H * D)
+            .AppendCurveSegment2(X + W / 2, Y, X + W / 4, Y + H * D, X + W / 2, Y + H * D)
+            .AppendLineSegment(X - W / 2, Y)
+        End With
+    End Sub
+    ''' <summary>
+    ''' The hanger above a box panel W wide at (X, Y): a wall H high, then the hang panel H high and
+    ''' B_Size narrower on each side with a butterfly hole in its middle. The creases at its base
+    ''' and at the fold go to Kline 1 and 2, 3 and 4.
+    ''' </summary>
+    Public Sub HangPart(ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal B_Size As Single)
+        Dim LineX(10), LineY(10) As Single
+        LineX(1) = X : LineY(1) = Y
+        LineX(2) = X : LineY(2) = Y + H
+        LineX(3) = X + B_Size : LineY(3) = LineY(2)
+        LineX(4) = LineX(3) : LineY(4) = Y + H * 2
+        LineX(5) = X + W - B_Size : LineY(5) = LineY(4)
+        LineX(6) = LineX(5) : LineY(6) = LineY(2)
+        LineX(7) = X + W : LineY(7) = LineY(2)
+        LineX(8) = X + W : LineY(8) = Y
+        LineGO1(LineX, LineY, 1, 8, 0)
+        Butterfly(X + W / 2, Y + H * 1.5 + H / 10, W / 3, H / 4, 0)
+        Butterfly(X + W / 2, Y + H * 1.5 - H / 10, W / 3, H / 4, 1)
+        SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
+        SeltaRia1.Kline_X(2) = X + W : SeltaRia1.Kline_Y(2) = Y
+        SeltaRia1.Kline_X(3) = LineX(3) : SeltaRia1.Kline_Y(3) = LineY(3)
+        SeltaRia1.Kline_X(4) = LineX(6) : SeltaRia1.Kline_Y(4) = LineY(6)
+    End Sub
+    ''' <summary>
+    ''' The upper half-lid of the one-piece handle box: a panel SW / 2 wide rising SH from (X, Y)
+    ''' (to the right for LR 0, to the left otherwise; downward for UD 0), topped by the handle
+    ''' SH / 2 high with a hand hole; its base crease goes to Kline 1 and 2.
+    ''' </summary>
+    Public Sub 一體成型手提盒上蓋型2(ByVal X As Single, ByVal Y As Single, ByVal A_Size As Single, ByVal LR As Integer, ByVal UD As Integer)
+        Dim E_X As Single
+        handBoxupr(X, Y, UD, SeltaRia1.SW / 2, LR, E_X)
+    End Sub
+    ''' <summary>
+    ''' The half-lid of 一體成型手提盒上蓋型2 lens wide; E_X is given its far x.
+    ''' </summary>
+    Public Function handBoxupr(ByVal X As Single, ByVal Y As Single, ByVal UD As Integer, ByVal lens As Single, ByVal LR As Integer, ByRef E_X As Single) As Object
+        Dim LineX(10), LineY(10) As Single
+        Dim DX As Single = If(LR = 0, 1, -1)
+        Dim DY As Single = If(UD = 0, -1, 1)
+        Dim HandleH As Single = SeltaRia1.SH / 2
+        LineX(1) = X : LineY(1) = Y
+        LineX(2) = X : LineY(2) = Y + (SeltaRia1.SH + HandleH) * DY
+        LineX(3) = X + lens * DX : LineY(3) = LineY(2)
+        LineX(4) = LineX(3) : LineY(4) = Y
+        LineGO1(LineX, LineY, 1, 4, 0)
+        ' The hand hole: a third of the handle high, from a quarter of the width to the fold.
+        插孔(Math.Min(X + lens * DX / 4, LineX(3)), Y + (SeltaRia1.SH + HandleH / 3) * DY - If(DY < 0, HandleH / 3, 0), lens * 3 / 4, HandleH / 3, 0)
+        SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
+        SeltaRia1.Kline_X(2) = LineX(4) : SeltaRia1.Kline_Y(2) = Y
+        E_X = LineX(3)
+        Return crv
+    End Function
+    ''' <summary>
+    ''' The dust flap of the handle box: BoxEarNew1's ear EarSize high on a side W wide at (X, Y).
+    ''' </summary>
+    Public Function handBoxEar(ByVal X As Single, ByVal Y As Single, ByVal EarSize As Single, ByVal W As Single, ByVal A_Size As Single) As Object
+        BoxEarNew1(X, Y, EarSize, W, A_Size, SeltaRia1.B_Size, 0, 0)
+        Return crv
+    End Function
+    ''' <summary>
+    ''' The bleed round a handle-box ear: earsize wide from (X, Y), to the right for LR 0 and to the
+    ''' left otherwise, SW high, filled as the other bleed areas.
+    ''' </summary>
+    Public Sub HandboxLRearOutLine(ByVal X As Single, ByVal Y As Single, ByVal earsize As Single, ByVal LR As Integer)
+        Dim D As Single = If(LR = 0, 1, -1)
+        CreateRectangleB(X, Y, X + (earsize + 0.5) * D, Y + SeltaRia1.SW, 10, 10, 0, 0)
+    End Sub
 End Module

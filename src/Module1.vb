@@ -1493,4 +1493,50 @@ Module Module1
 
     End Sub
 
+    ''' <summary>
+    ''' The corner arc of LeftRadianNew, appended to crv; LeftRadianAAA is the same name.
+    ''' </summary>
+    Sub LeftRadianaaa(ByVal Rad_X1 As Single, ByVal Rad_Y1 As Single, ByVal RadiusLong As Single, ByVal ContralSiez As Single, ByVal RL As Short, ByVal Direction As Short)
+        LeftRadianNew(Rad_X1, Rad_Y1, RadiusLong, ContralSiez, RL, Direction)
+    End Sub
+    ''' <summary>
+    ''' The tongue of TonugLine: from its base on the edge (y + TL for "up", y - TL for "down") to
+    ''' its tip at y, tw wide, the tip corners rounded by TR. The base crease goes to Kline 1 and 2.
+    ''' The tongue is appended to crv, which is returned.
+    ''' </summary>
+    Function TongueBuckle(ByVal x As Single, ByVal y As Single, ByVal TL As Single, ByVal tw As Single, ByVal TR As Single, ByVal UpDown As String) As Object
+        Dim Lox(10), Loy(10) As Single
+        Dim D As Single = If(UpDown = "down", -1, 1)
+        If TR > tw / 2 Then TR = tw / 2
+        If TR > TL Then TR = TL
+        Lox(1) = x : Loy(1) = y + TL * D
+        Lox(2) = x : Loy(2) = y + TR * D
+        Lox(3) = x + TR : Loy(3) = y
+        Lox(4) = x + tw - TR : Loy(4) = y
+        Lox(5) = x + tw : Loy(5) = y + TR * D
+        Lox(6) = x + tw : Loy(6) = Loy(1)
+        LineGO1(Lox, Loy, 1, 2, 0)
+        crv.CreateSubPath(Lox(2), Loy(2)).AppendCurveSegment2(Lox(3), Loy(3), x, y, Lox(3), Loy(3))
+        LineGO1(Lox, Loy, 3, 4, 0)
+        crv.CreateSubPath(Lox(4), Loy(4)).AppendCurveSegment2(Lox(5), Loy(5), x + tw, y, Lox(5), Loy(5))
+        LineGO1(Lox, Loy, 5, 6, 0)
+        SeltaRia1.Kline_X(1) = Lox(1) : SeltaRia1.Kline_Y(1) = Loy(1)
+        SeltaRia1.Kline_X(2) = Lox(6) : SeltaRia1.Kline_Y(2) = Loy(6)
+        Return crv
+    End Function
+    Sub TongueBuckle1(ByVal x As Single, ByVal y As Single, ByVal TL As Single, ByVal tw As Single, ByVal TR As Single, ByVal UpDown As String)
+        TongueBuckle(x, y, TL, tw, TR, UpDown)
+    End Sub
+    ''' <summary>
+    ''' Rectangle between two corners, filled with C, M, y, K and outlined as LineGOB does.
+    ''' </summary>
+    Function CreateRectangleB(ByVal X1 As Single, ByVal Y1 As Single, ByVal X2 As Single, ByVal Y2 As Single, ByVal C As Short, ByVal M As Short, ByVal y As Short, ByVal K As Short)
+        Dim Lox() As Single = {X1, X2, X2, X1}
+        Dim Loy() As Single = {Y1, Y1, Y2, Y2}
+        Return LineGOB(Lox, Loy, 0, 3, C, M, y, K)
+    End Function
+
+    Public Enum cdrUnit
+        cdrCentimeter = 4
+    End Enum
 End Module

@@ -355,4 +355,14 @@ Module SeltaRia1
                 LineGO1(Pts, Ptt, 1, 5, 0)
         End Select
     End Sub
+    ''' <summary>
+    ''' The editions that SoftFunction holds: 體驗版 ends the program, 製作版型稿 and 試用版設定 hide options.
+    ''' </summary>
+    Public Enum SoftFunctionLevel
+        體驗版 = 0
+        縮小版 = 1
+        製作版型稿 = 2
+        試用版設定 = 3
+        版型 = 4
+    End Enum
 End Module

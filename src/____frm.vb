@@ -61,10 +61,10 @@ Public Class 系統設定frm
         KlineK = Val(KLine_Kbox.Text)
         KlineWidth = Val(Line_LineWidth.Text)
 
-        WriteDrawInf("KLine_C", KlineC, "SeltaRiaSet", 0)
-        WriteDrawInf("KLine_M", KlineM, "SeltaRiaSet", 0)
-        WriteDrawInf("KLine_Y", KlineY, "SeltaRiaSet", 0)
-        WriteDrawInf("KLine_K", KlineK, "SeltaRiaSet", 0)
+        WriteDrawInf("Kline_C", KlineC, "SeltaRiaSet", 0)
+        WriteDrawInf("Kline_M", KlineM, "SeltaRiaSet", 0)
+        WriteDrawInf("Kline_Y", KlineY, "SeltaRiaSet", 0)
+        WriteDrawInf("Kline_K", KlineK, "SeltaRiaSet", 0)
         WriteDrawInf("Line_LineWidth", KlineWidth, "SeltaRiaSet", 0)
     End Sub
 

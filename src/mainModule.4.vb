@@ -73,4 +73,24 @@ Partial Module mainModule
 
 
 
+    ''' <summary>
+    ''' The vertical twin of SizelineW1: a dimension from (x, y1) to (x, y2) with its text at (TxtX,
+    ''' TxtY).
+    ''' </summary>
+    Sub SizelineH1(ByVal y1 As Double, ByVal x As Double, ByVal y2 As Double, ByVal TxtX As Single, Optional ByVal TxtY As Single = 0, Optional ByVal TextRotation As Single = 0)
+        DRAW.ActiveLayer.CreateLinearDimension(1, DRAW.CreateSnapPoint(x, y1), DRAW.CreateSnapPoint(x, y2), True, TxtX, TxtY, 0, 2, True, 14, 1, False, False, True, "", "", -1, DRAW.ArrowHeads(1), DRAW.CreateCMYKColor(100, 100, 0, 0), "Arial", 10, DRAW.CreateCMYKColor(100, 0, 0, 0))
+    End Sub
+    ''' <summary>
+    ''' The size caption: Text at (x, y) on the active layer.
+    ''' </summary>
+    Sub UsersName(ByVal x As Single, ByVal y As Single, ByVal Text As String)
+        DRAW.ActiveLayer.CreateArtisticText(x, y, Text)
+    End Sub
+    ''' <summary>
+    ''' The cut mark of DrawLineArta1 with the vertical sides named as the callers name them: S 0
+    ''' above (x, y), 1 left, 2 right, 3 below. It is appended to crv.
+    ''' </summary>
+    Sub DrawLineArt(ByVal x As Single, ByVal y As Single, ByVal S As Single)
+        DrawLineArta1(x, y, If(S = 0, 3, If(S = 3, 0, S)))
+    End Sub
 End Module

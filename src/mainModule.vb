@@ -5,6 +5,21 @@ Partial Module mainModule
         StarUp_frm.Show()
     End Sub
 
+    ''' <summary>
+    ''' Makes the drawing application named by CorelVer and sets DRAW and Corelshell; False, after a
+    ''' message, when none can be made.
+    ''' </summary>
+    Public Function OpenDRAW() As Boolean
+        Try
+            DRAW = CreateObject(SeltaRia1.CorelVer)
+        Catch ex As Exception
+            MsgBox(SeltaRia1.CorelVer & ": " & ex.Message, MsgBoxStyle.Exclamation)
+            Return False
+        End Try
+        SeltaRia1.Corelshell = DRAW.CorelScript
+        Return True
+    End Function
+
     Public Sub PastSide(ByVal x As Single, _
                         ByVal y As Single, _
                         ByVal L As Single, _
@@ -168,5 +183,130 @@ Partial Module mainModule
         Dup = DRAW.ActiveLayer.CreateLinearDimension(DRAW.cdrLinearDimensionType.cdrDimensionHorizontal, uup, idd, True, x, y, DRAW.cdrDimensionStyle.cdrDimensionStyleDecimal, Units:=DRAW.cdrDimensionLinearUnits.cdrDimensionUnitCentimeters)
         ' Places the text 1 unit below y.
         Dup.Dimension.TextShape.SetPosition(x + hd / 2, y - 1)
+    End Sub
+    ''' <summary>
+    ''' The vertical twin of SizelineW: a dimension from (x, y1) to (x, y2), its line lineheight to
+    ''' the right of x for RL = 0, to the left for any other value.
+    ''' </summary>
+    Public Sub SizelineH(ByVal x As Double, ByVal y1 As Double, _
+                            ByVal y2 As Double, ByVal lineheight As Single, _
+                            Optional ByVal RL As Integer = 0)
+        Dim Wide As Single
+        If RL = 0 Then
+            Wide = x + lineheight
+        Else
+            Wide = x - lineheight
+        End If
+        DRAW.ActiveLayer.CreateLinearDimension(1, DRAW.CreateSnapPoint(x, y1), DRAW.CreateSnapPoint(x, y2), True, Wide, , 0, Units:=14)
+    End Sub
+    ''' <summary>
+    ''' The glue flap of PastSide with ends tapered by a third of its width instead of 0.5, so a
+    ''' wide flap folds clear of the panels beside it.
+    ''' </summary>
+    Public Sub PastSideNew(ByVal x As Single, ByVal y As Single, ByVal L As Single, ByVal w As Single, ByVal RL As String)
+        Dim m(10), n(10) As Single
+        Dim D As Single = If(RL = "L", -1, 1)
+        m(1) = x : n(1) = y
+        m(2) = m(1) + w * D : n(2) = n(1) - w / 3
+        m(3) = m(2) : n(3) = n(1) - L + w / 3
+        m(4) = m(1) : n(4) = n(1) - L
+        Call LineGO1(m, n, 1, 4, 0)
+    End Sub
+    ''' <summary>
+    ''' The registration check: SoftFunction takes the edition that the licence service grants the
+    ''' stored serial number, and stays as it is when there is none or it is refused.
+    ''' </summary>
+    Public Sub CheckSernumber()
+        Dim Serial As String = GetEnlyinf("SerialNumber", "SeltaRiaReg", "")
+        If Serial = "" Then Exit Sub
+        Dim Level As Short = CreateObject("SeltaRia.Licence").Check(Serial)
+        If Level > 0 Then SeltaRia1.SoftFunction = Level
+    End Sub
+    ''' <summary>
+    ''' Reads the value named Key in Section of the program's settings, or DefaultValue.
+    ''' </summary>
+    Public Function GetEnlyinf(ByVal Key As String, ByVal Section As String, ByVal DefaultValue As Object) As String
+        Return GetSetting("SeltaRia", Section, Key, CStr(DefaultValue))
+    End Function
+    ''' <summary>
+    ''' Writes Value under Key in Section of the program's settings, kept across runs.
+    ''' </summary>
+    Public Sub WriteDrawInf(ByVal Key As String, ByVal Value As Object, ByVal Section As String, ByVal Flag As Integer)
+        SaveSetting("SeltaRia", Section, Key, CStr(Value))
+    End Sub
+    ''' <summary>
+    ''' Starts a die-line: a new page PageW by PageH with its layers, the 尺寸台紙 layer active, and a
+    ''' new crv and sX.
+    ''' </summary>
+    Public Sub 刀版開始(ByVal PageW As Single, ByVal PageH As Single)
+        SetNewPage()
+        SeltaRia1.doc1.MasterPage.SetSize(PageW, PageH)
+        DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate()
+        新刀線()
+    End Sub
+    Public Sub 新刀線()
+        crv = DRAW.ActiveDocument.CreateCurve
+        sX = DRAW.ActiveLayer.CreateLineSegment(0, 0, 0, 0)
+    End Sub
+    ''' <summary>
+    ''' Gives sX the paths of crv: the cut outline for COL 0, the creases for COL 1, named as the
+    ''' other forms name them.
+    ''' </summary>
+    Public Sub 刀版完成(ByVal COL As Short)
+        sX.Curve.CopyAssign(crv)
+        sX.Fill.ApplyNoFill()
+        sX.Name = If(COL = 0, "Dstr_BoxTM_Line", "Dstr_Boxk_Line")
+        SetOutLineColor(COL, sX)
+    End Sub
+    ''' <summary>
+    ''' The options that fm has checked, for a die-line within X1..X2 and Y1..Y2: its width and
+    ''' height dimensions, the bleed 0.5 outside it, cut marks at its corners, and guides at GX.
+    ''' </summary>
+    Public Sub 刀版選項(ByVal fm As frmBase, ByVal X1 As Single, ByVal Y1 As Single, ByVal X2 As Single, ByVal Y2 As Single, ByVal ParamArray GX() As Single)
+        If fm.Chk_Buld_A.Checked Then
+            DRAW.ActivePage.Layers(My.Resources.製稿圖層).Activate()
+            CreateRectangleB(X1 - 0.5, Y1 - 0.5, X2 + 0.5, Y2 + 0.5, 10, 10, 0, 0)
+        End If
+        If fm.Chk_CutLine_A.Checked Then
+            DRAW.ActivePage.Layers(My.Resources.裁切線).Activate()
+            新刀線()
+            DrawLineArta1(X1, Y1, 1) : DrawLineArta1(X1, Y2, 1)
+            DrawLineArta1(X2, Y1, 2) : DrawLineArta1(X2, Y2, 2)
+            刀版完成(2)
+            sX.Name = ""
+        End If
+        If fm.Chk_Dimension_A.Checked Then
+            DRAW.ActivePage.Layers(My.Resources.尺寸標示).Activate()
+            SizelineW1(X1, Y2, X2, Y2 + 1, 0)
+            SizelineH1(Y1, X1, Y2, X1 - 1, 0, 0)
+        End If
+        If fm.Chk_GuideLine_A.Checked Then
+            GuideLine(Y1, 0) : GuideLine(Y2, 0)
+            For Each x As Single In GX
+                GuideLine(x, 1)
+            Next
+        End If
+        DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate()
+    End Sub
+    ''' <summary>
+    ''' The edition gate of a drawing form, as its siblings have it: 0 ends the program, 2 and 3
+    ''' hide the bleed and the dimensions (2 the guide lines too).
+    ''' </summary>
+    Public Sub 版本限制(ByVal fm As frmBase)
+        Select Case SeltaRia1.SoftFunction
+            Case 0
+                MsgBox(My.Resources.Resources.體驗版到期)
+                End
+            Case 2, 3
+                fm.Chk_Buld_A.Visible = False : fm.Chk_Buld_A.Checked = False
+                fm.Chk_Dimension_A.Visible = False : fm.Chk_Dimension_A.Checked = False
+                If SeltaRia1.SoftFunction = 2 Then fm.Chk_GuideLine_A.Visible = False : fm.Chk_GuideLine_A.Checked = False
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Ends a drawing: nothing is left selected in the document.
+    ''' </summary>
+    Public Sub EndDraw()
+        DRAW.ActiveDocument.CreateSelection()
     End Sub
 End Module
