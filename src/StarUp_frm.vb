@@ -598,7 +598,7 @@ Public Class StarUp_frm
                 BA015_Frm_吊掛盒.Show()
             Case My.Resources.Resources.吊掛盒勾插底型
                 BA015_Frm_吊掛盒.Show()
-            Case My.Resources.Resources.吊掛盒雙蓋型
+            Case My.Resources.Resources.吊掛盒雙蓋型, My.Resources.Resources.吊掛盒糊底型
                 BA015_Frm_吊掛盒.Show()
             Case My.Resources.Resources.吊掛斜邊盒插底型
                 BA017_Frm_吊掛斜邊盒.Show()
