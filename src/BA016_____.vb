@@ -208,6 +208,7 @@ Partial Public Class BA016_Frm_天地蓋盒
         ' Kept False until the controls are set, so the paper-size callbacks do not recalculate
         ' halfway through loading.
         InitFlag = False
+        ReDim Ax(91), Ay(91), CX(48), CY(48), KLineX(28), KLineY(28)
         Me.Text = SoftTitle
         ' A title matching neither variant leaves the folded-edge controls as they were designed.
         Select Case SoftTitle

@@ -2,6 +2,7 @@ Public Class OA002_Frm_物件裁切線
 
 
     Public Overrides Sub Go開始繪製()
+        If OpenDRAW() = False Then Exit Sub
 
         Try
             Dim Buffer(20)

@@ -15,7 +15,8 @@ Namespace Global.CorelDRAW
     Public Class Application
         Public Shared Documents As New List(Of Document)
         Public Unit As Integer = 4
-        Public ActiveDocument As Document
+        ' One running application, as CorelDRAW is: each CreateObject sees the same active document.
+        Public Shared ActiveDocument As Document
         Public ReadOnly ActiveWindow As New Window()
         Public ReadOnly CorelScript As New CorelScript(Me)
 
@@ -304,6 +305,33 @@ Namespace Global.CorelDRAW
         Public Sub ConvertToCurves()
             Type = "curve"
         End Sub
+        ''' <summary>A perspective is an effect the stand-in does not render: the shape keeps its geometry.</summary>
+        Public Sub CreatePerspective(Optional horizVanishX As Double = 0, Optional horizVanishY As Double = 0,
+                                     Optional vertVanishX As Double = 0, Optional vertVanishY As Double = 0)
+        End Sub
+        ''' <summary>The blend between this shape and another, kept as a named blend shape with its settings.</summary>
+        Public Function CreateBlend(shape As Shape, Optional path As Object = Nothing, Optional [Loop] As Boolean = False) As Shape
+            Return Layer.Add(New Shape(Layer) With {.Type = "blend", .Name = Name & "+" & shape.Name})
+        End Function
+        Public ReadOnly Blend As New Blend()
+        Public ReadOnly Transparency As New Transparency()
+    End Class
+
+    Public Class Blend
+        Public LinkAcceleration As Boolean
+    End Class
+
+    ''' <summary>A fountain transparency's kind, opacity range and the line it runs along.</summary>
+    Public Class Transparency
+        Public Kind As String = "none"
+        Public StartTransparency, EndTransparency As Integer
+        Public StartX, StartY, EndX, EndY As Double
+        Public Function ApplyFountainTransparency(Optional start As Integer = 0, Optional [end] As Integer = 100, Optional type As Integer = 1,
+                                                  Optional angle As Double = 0, Optional steps As Integer = 256, Optional edgePad As Integer = 0,
+                                                  Optional midPoint As Integer = 50) As Transparency
+            Kind = "fountain" : StartTransparency = start : EndTransparency = [end]
+            Return Me
+        End Function
     End Class
 
     ''' <summary>Shapes taken together: the selection, a layer's shapes.</summary>
@@ -353,6 +381,14 @@ Namespace Global.CorelDRAW
                 Return If(Ys().Any(), Ys().Max() - Ys().Min(), 0)
             End Get
         End Property
+        ''' <summary>Scales the shapes about their top left corner to the width, and to the height or in proportion.</summary>
+        Public Sub SetSize(width As Double, Optional height As Double = -1)
+            Dim x0 = LeftX, y0 = TopY, sx = If(SizeWidth > 0, width / SizeWidth, 1)
+            Dim sy = If(height < 0, sx, If(SizeHeight > 0, height / SizeHeight, 1))
+            For Each sh In Items
+                sh.Transform(Function(x, y) {x0 + (x - x0) * sx, y0 + (y - y0) * sy})
+            Next
+        End Sub
         Public Sub RotateEx(angle As Double, centerX As Double, centerY As Double)
             Dim a = angle * Math.PI / 180, c = Math.Cos(a), s = Math.Sin(a)
             For Each sh In Items
@@ -473,7 +509,7 @@ Namespace Global.CorelDRAW
                                               Optional Precision As Integer = 2, Optional ShowUnits As Boolean = True, Optional Units As Integer = 14,
                                               Optional Placement As Integer = 0, Optional HorizontalText As Boolean = False,
                                               Optional BoldText As Boolean = False, Optional AddLeadingZero As Boolean = False,
-                                              Optional AddTrailingZero As Boolean = False, Optional Prefix As String = "",
+                                              Optional Prefix As String = "",
                                               Optional Suffix As String = "", Optional OutlineWidth As Double = -1,
                                               Optional Arrows As Object = Nothing, Optional OutlineColor As Color = Nothing,
                                               Optional Font As String = "Arial", Optional Size As Double = 10,
@@ -602,7 +638,10 @@ Namespace Global.CorelDRAW
                 Dim p As New Page(Me)
                 Pages.Add(p)
                 ActivePage = p
-                p.CreateLayer("Layer 1")
+                ' As in CorelDRAW 12, a new page has the layers of the document's first page.
+                For Each name In If(Pages.Count = 1, {"Layer 1"}, Pages(1).Layers.Select(Function(l) l.Name).ToArray())
+                    p.CreateLayer(name)
+                Next
             Next
         End Sub
         Public Function CreateCurve() As Curve
