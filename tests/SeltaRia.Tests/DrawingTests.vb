@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 <Collection("Program")>
 Public Class DrawingTests
 
-    Private Shared Function Open(tab As String, entry As String) As Form
+    Friend Shared Function Open(tab As String, entry As String) As Form
         Dim start = Global.SeltaRia.My.MyProject.Forms.StarUp_frm
         start.Show()
         ' Behind the checks that the start ran: the test grants the edition and the agreement.
@@ -17,7 +17,7 @@ Public Class DrawingTests
         Dim list = start.TabControl1.SelectedTab.Controls.OfType(Of ListBox)().First()
         list.Text = entry
         start.執行()
-        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) TypeOf f Is frmBase)
+        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot start)
     End Function
 
     <Fact>
