@@ -7,17 +7,45 @@ Imports System.Windows.Forms
 <Collection("Program")>
 Public Class DrawingTests
 
-    Friend Shared Function Open(tab As String, entry As String) As Form
-        Dim start = Global.SeltaRia.My.MyProject.Forms.StarUp_frm
-        start.Show()
+    ''' <summary>The start window with the tab and entry chosen, behind the checks that its start ran.</summary>
+    Friend Shared Function Start(tab As String, entry As String) As StarUp_frm
+        Dim window = Global.SeltaRia.My.MyProject.Forms.StarUp_frm
+        window.Show()
         ' Behind the checks that the start ran: the test grants the edition and the agreement.
         SeltaRia1.SoftFunction = 4
         SeltaRia1.AgreeFlag = True
-        start.TabControl1.SelectedTab = start.TabControl1.TabPages.Cast(Of TabPage)().First(Function(p) p.Text = tab)
-        Dim list = start.TabControl1.SelectedTab.Controls.OfType(Of ListBox)().First()
+        window.TabControl1.SelectedTab = window.TabControl1.TabPages.Cast(Of TabPage)().First(Function(p) p.Text = tab)
+        Dim list = window.TabControl1.SelectedTab.Controls.OfType(Of ListBox)().First()
         list.Text = entry
-        start.執行()
-        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot start)
+        Return window
+    End Function
+
+    Friend Shared Function Open(tab As String, entry As String) As Form
+        Dim window = Start(tab, entry)
+        window.執行()
+        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot window)
+    End Function
+
+    ''' <summary>
+    ''' Runs act; the first modal window that it opens (a dialog, a message) is handed to answer.
+    ''' Returns that window's message, or its title, or Nothing when none opened.
+    ''' </summary>
+    Friend Shared Function Answering(act As Action, answer As Action(Of Form)) As String
+        Dim said As String = Nothing
+        Dim ticks As New Timer With {.Interval = 50}
+        AddHandler ticks.Tick, Sub()
+                                   Dim modal = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                                   If modal Is Nothing Then Return
+                                   ticks.Stop()
+                                   ' Mono's message box keeps its text in this field.
+                                   Dim text = modal.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                   said = If(text Is Nothing, modal.Text, text.GetValue(modal))
+                                   answer(modal)
+                               End Sub
+        ticks.Start()
+        act()
+        ticks.Dispose()
+        Return said
     End Function
 
     <Fact>

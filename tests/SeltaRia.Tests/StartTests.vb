@@ -1,5 +1,9 @@
+Imports System.Diagnostics
+Imports System.Windows.Forms
+
 ''' <summary>
-''' The jobs of the start window that are not drawing forms: the tools and the system settings.
+''' The jobs of the start window that are not drawing forms: the tools, the system settings, the
+''' agreement, the registration and the language.
 ''' </summary>
 <Collection("Program")>
 Public Class StartTests
@@ -43,4 +47,68 @@ Public Class StartTests
             Assert.Equal(70, SeltaRia1.KlineK)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub NothingButTheInfoTabOpensBeforeTheAgreementIsAccepted()
+        Dim start = DrawingTests.Start("工具", "單位換算")
+        SeltaRia1.AgreeFlag = False
+        ' Declined: the dialog closes and the tool does not open.
+        Dim asked = DrawingTests.Answering(AddressOf start.執行, Sub(dialog) CType(dialog, 授權使用frm).Button2.PerformClick())
+        Assert.NotNull(asked)
+        Assert.False(SeltaRia1.AgreeFlag)
+        Assert.Empty(Application.OpenForms.OfType(Of 單位換算frm)())
+        ' Accepted: the first box opens only after the second is ticked, the button only after both.
+        Dim enabled As New List(Of Boolean)
+        DrawingTests.Answering(AddressOf start.執行,
+            Sub(dialog)
+                Dim agreement = CType(dialog, 授權使用frm)
+                agreement.CheckBox2.Checked = True
+                enabled.Add(agreement.Button1.Enabled)
+                enabled.Add(agreement.CheckBox1.Enabled)
+                agreement.CheckBox1.Checked = True
+                enabled.Add(agreement.Button1.Enabled)
+                agreement.Button1.PerformClick()
+            End Sub)
+        Assert.Equal({False, True, True}, enabled)
+        Assert.True(SeltaRia1.AgreeFlag)
+        Assert.Equal("True", Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\seltariax4", "AgreeFlag", Nothing))
+        Application.OpenForms.OfType(Of 單位換算frm)().Single().Close()
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationTellsAKeyIsRefusedAndTheProgramStaysUnregistered()
+        Dim start = DrawingTests.Start("資訊", "註冊資訊")
+        SeltaRia1.SoftFunction = 0
+        start.執行()
+        Dim registration = Application.OpenForms.OfType(Of 註冊frm)().Single()
+        registration.TextBox1.Text = "1234-5678-9012"
+        Dim said = DrawingTests.Answering(AddressOf registration.Button1.PerformClick, Sub(message) message.Close())
+        Assert.Equal("尚未註冊", said)
+        Assert.Equal(0, SeltaRia1.SoftFunction)
+        registration.Close()
+        ' The next start finds no registration: the unregistered title, and no draw button.
+        Using again As New StarUp_frm()
+            again.Show()
+            Assert.Equal("尚未註冊", again.Text)
+            Assert.False(again.Button1.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LanguageChosenIsKeptForTheNextStart()
+        ' Choosing a language ends the program, so each run is a process of its own.
+        Assert.Equal("", RunAlone("英文"))
+        Assert.Equal("en-US 英文", RunAlone("start"))
+        Assert.Equal("", RunAlone("自動偵測"))
+        Assert.Equal(Globalization.CultureInfo.CurrentUICulture.Name & " 自動偵測", RunAlone("start"))
+    End Sub
+
+    ''' <summary>Runs LanguageRun with the argument given; returns what it wrote, after it ended with exit code 0.</summary>
+    Private Shared Function RunAlone(argument As String) As String
+        Dim run = Process.Start(New ProcessStartInfo("mono", """" & New Uri(GetType(LanguageRun).Assembly.CodeBase).LocalPath & """ " & argument) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output = run.StandardOutput.ReadToEnd()
+        run.WaitForExit()
+        Assert.Equal(0, run.ExitCode)
+        Return output
+    End Function
 End Class
