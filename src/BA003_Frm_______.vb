@@ -428,7 +428,7 @@ Public Class BA003_Frm_上掀式展示盒
             .Layers(My.Resources.尺寸台紙).Editable = False
         End With
         '=====
-        If Me.Chk_Dimension_A.Checked = True Then
+        If Me.Chk_Buld_A.Checked = True Then
             ' Bleeding reassigns the fields bx2, by2, X2 and Y2. The guides and cut marks below
             ' that use bx2 therefore read the value Bleeding sets, not the flap fold set at the
             ' start of the A3 part.

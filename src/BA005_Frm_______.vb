@@ -72,7 +72,7 @@ Public Class BA005_Frm_上掀盒母子扣
         End If
         ' The side fold must be at least twice the board thickness plus 1 mm. For example, a 0.5
         ' mm board needs 2 mm.
-        If Val(txtL2.Text) < Val(TexPaperDepth.Text) * 2 + 1 Then
+        If Val(txtL2.Text) < Val(Tex_PaperDepthA.Text) * 2 + 1 Then
             MsgBox(My.Resources.摺邊至少要有紙厚的2倍以上)
             Exit Sub
         End If
@@ -116,7 +116,7 @@ Public Class BA005_Frm_上掀盒母子扣
         SL = CSng(Val(txtSL.Text) / 10)
         SW = CSng(Val(txtSW.Text) / 10)
         SH = CSng(Val(txtSH.Text) / 10)
-        Ply = CSng(Val(TexPaperDepth.Text) / 10)
+        Ply = CSng(Val(Tex_PaperDepthA.Text) / 10)
         TonW = CSng(Val(TextBox6.Text) / 10)
         TonH = CSng(Val(TextBox5.Text) / 10)
         TonDW = CSng(Val(TextBox1.Text) / 10)
@@ -395,10 +395,10 @@ Public Class BA005_Frm_上掀盒母子扣
             .Layers(My.Resources.尺寸台紙).Editable = False
         End With
         ''============  後處理
-        If CheckBox3.Checked Then Bleeding()
+        If Chk_Buld_A.Checked Then Bleeding()
         導線()
         裁切線()
-        If CheckBox4.Checked Then
+        If Chk_Dimension_A.Checked Then
             DRAW.ActivePage.Layers(My.Resources.尺寸標示).Activate
             Dimlabel()
         End If
@@ -407,11 +407,11 @@ Public Class BA005_Frm_上掀盒母子扣
         全螢幕預覽()
     End Sub
     ''' <summary>
-    ''' Cut marks are placed at outline points only when CheckBox1 is set. They use a new crv and sX
+    ''' Cut marks are placed at outline points only when Chk_CutLine_A is set. They use a new crv and sX
     ''' of their own.
     ''' </summary>
     Sub 裁切線()
-        If CheckBox1.Checked Then
+        If Chk_CutLine_A.Checked Then
             DRAW.ActivePage.Layers(My.Resources.裁切線).Activate
             crv = DRAW.ActiveDocument.CreateCurve
             sX = DRAW.ActiveLayer.CreateLineSegment(AHx(31), AHy(31), AHx(31), AHy(31))
@@ -477,7 +477,7 @@ Public Class BA005_Frm_上掀盒母子扣
     End Sub
 
     Sub 導線()
-        If CheckBox2.Checked Then
+        If Chk_GuideLine_A.Checked Then
             GuideLine(AHx(18), 1)
             GuideLine(AHx(17), 1)
             GuideLine(AHx(16), 1)

@@ -1122,7 +1122,7 @@ Public Class BA012_Frm_立體摺邊上蓋盒
             Call 繪製出血()
             DRAW.ActivePage.Layers(My.Resources.製稿圖層).Activate
         End If
-        If Chk_GuideLine_A.Checked Then
+        If Chk_CutLine_A.Checked Then
             Call 繪製裁切線()
         End If
 
@@ -1137,7 +1137,7 @@ Public Class BA012_Frm_立體摺邊上蓋盒
         End If
 
 
-        If Chk_CutLine_A.Checked Then Call 繪製導線()
+        If Chk_GuideLine_A.Checked Then Call 繪製導線()
 
 
         DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Editable = False

@@ -330,9 +330,9 @@ Public Class BA022_Frm_方形中摺盒
         ' the creases belong on the cut layer.
         k線()
 
-        If BuldChk.Checked = True Then 製稿圖層()
-        If GuideLineChk.Checked = True Then 導線()
-        If CutLineChk.Checked = True Then 裁切線()
+        If Chk_Buld_A.Checked = True Then 製稿圖層()
+        If Chk_GuideLine_A.Checked = True Then 導線()
+        If Chk_CutLine_A.Checked = True Then 裁切線()
     End Sub
 
     ''' <summary>

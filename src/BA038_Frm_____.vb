@@ -70,7 +70,7 @@ Public Class BA038_Frm_多邊酒盒
 		Call DrawLineArta1(x2, AY(0) - SW, 2)
 		Call DrawLineArta1(x2, AY(0) - SW - InsertSize, 2)
 
-		crv.CopyAssign(SX.Curve)
+		SX.Curve.CopyAssign(crv)
 		SX.Fill.ApplyNoFill()
 		' The layer is locked after drawing; anything drawn on it later has to unlock it first.
 		DRAW.ActivePage.Layers(My.Resources.裁切線).Editable = False
@@ -235,7 +235,7 @@ Public Class BA038_Frm_多邊酒盒
 		Call LineGO1(AX, AY, 12, 13, 0)
 		'===================================================================
 
-		crv.CopyAssign(SX.Curve)
+		SX.Curve.CopyAssign(crv)
 		SX.Fill.ApplyNoFill()
 
 		'=====================================================================
@@ -387,7 +387,7 @@ Public Class BA038_Frm_多邊酒盒
 		Call LineGO1(K1, K2, 35, 36, 1)
 
 		'========================================
-		crv.CopyAssign(SX.Curve)
+		SX.Curve.CopyAssign(crv)
 		SX.Fill.ApplyNoFill()
 		SX.Name = "Dstr_Boxk_Line"
 		SX.Selected = True

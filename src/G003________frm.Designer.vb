@@ -23,8 +23,6 @@ Partial Class G003_左右_支架型三frm
     Me.TexPaperDepthA = New System.Windows.Forms.TextBox
     Me.RadioButtonA4 = New System.Windows.Forms.RadioButton
     Me.RadioButtonA3A = New System.Windows.Forms.RadioButton
-    Me.RadioButtonA2A = New System.Windows.Forms.RadioButton
-    Me.RadioButtonA1A = New System.Windows.Forms.RadioButton
     Me.GroupBox3 = New System.Windows.Forms.GroupBox
     Me.TextBox3 = New System.Windows.Forms.TextBox
     Me.TextBox2 = New System.Windows.Forms.TextBox

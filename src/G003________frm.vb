@@ -60,8 +60,8 @@ Public Class G003_左右_支架型三frm
         A_Size = 0.2
       ElseIf RadioButtonA3A.Checked = True Then
         A_Size = 0.3
-      ElseIf RadioButtonA4.Checked = True Then
-        A_Size = Val(TexPaperDepthA.Text) / 10
+      ElseIf RadioButtonA4A.Checked = True Then
+        A_Size = Val(Tex_PaperDepthA.Text) / 10
       End If
 
       ' Example: SL = 5, A_Size = 0.1, sla = 4, sHa = 2 gives ((5 + 0.2 + 4) * 2) + 2 + 2 = 22.4.

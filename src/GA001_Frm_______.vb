@@ -520,7 +520,7 @@ Public Class GA001_Frm_左右支架型一
         Size1 = Heig_Size / 2
         Size2 = Wid_Size / 2
 
-        lr1 = DRAW.ActiveDocument.Pages(1).CreateLayer(My.Resources.尺寸標示)
+        DRAW.ActivePage.Layers(My.Resources.尺寸標示).Activate()
         SizelineW1(AX(3), AY(3), AX(26), Size1 + 4, 0)
         SizelineW1(AX(3), AY(3), AX(6), Size1 + 1, AX(6) - Size2 - 2)
         SizelineW1(AX(7), AY(7), AX(8), Size1 + 3, AX(8) - Size2 - 2)
@@ -642,6 +642,7 @@ Public Class GA001_Frm_左右支架型一
         Dim st1 = DRAW.CreateDocument()
         st1.Unit = 4
         st1.MasterPage.SetSize(Wid_Size, Heig_Size)
+        lr1 = st1.Pages(1).CreateLayer(My.Resources.尺寸標示)
         lr1 = st1.Pages(1).CreateLayer(My.Resources.尺寸台紙)
         Dim r1, r2 As Single
         r1 = 0.3

@@ -245,15 +245,15 @@ Public Class 六面盒Form
         ' layers.
         K線()
 
-        If BuldChk.Checked Then
+        If Chk_Buld_A.Checked Then
             製稿圖層()
         End If
 
-        If GuideLineChk.Checked Then
+        If Chk_GuideLine_A.Checked Then
             導線()
         End If
 
-        If CutLineChk.Checked Then
+        If Chk_CutLine_A.Checked Then
             裁切線()
         End If
     End Sub

@@ -322,13 +322,13 @@ Public Class BA019_Frm_三角盒
         ' run before 製稿圖層 or 裁切線 activate their own layers.
         K線()
 
-        If BuldChk.Checked Then
+        If Chk_Buld_A.Checked Then
             製稿圖層()
         End If
-        If GuideLineChk.Checked Then
+        If Chk_GuideLine_A.Checked Then
             導線()
         End If
-        If CutLineChk.Checked Then
+        If Chk_CutLine_A.Checked Then
             裁切線()
         End If
 

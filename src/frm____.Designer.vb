@@ -31,10 +31,6 @@ Partial Class BA021_Frm_心鎖盒
         Me.RadioButton9 = New System.Windows.Forms.RadioButton
         Me.RadioButton7 = New System.Windows.Forms.RadioButton
         Me.RadioButton8 = New System.Windows.Forms.RadioButton
-        Me.Chk_Dimension_A = New System.Windows.Forms.CheckBox
-        Me.Chk_Buld_A = New System.Windows.Forms.CheckBox
-        Me.Chk_GuideLine_A = New System.Windows.Forms.CheckBox
-        Me.Chk_CutLine_A = New System.Windows.Forms.CheckBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox7.SuspendLayout()

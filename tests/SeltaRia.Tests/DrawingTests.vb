@@ -20,8 +20,9 @@ Public Class DrawingTests
         Return window
     End Function
 
-    Friend Shared Function Open(tab As String, entry As String) As Form
+    Friend Shared Function Open(tab As String, entry As String, Optional edition As Short = 4) As Form
         Dim window = Start(tab, entry)
+        SeltaRia1.SoftFunction = edition
         window.執行()
         Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f IsNot window)
     End Function
@@ -66,13 +67,18 @@ Public Class DrawingTests
     End Sub
 
     ''' <summary>The die-line: the cut and crease lines on their layer 尺寸台紙, else on the drafting layer, else on any.</summary>
-    Private Shared Function DieLine() As CorelDRAW.ShapeRange
+    Friend Shared Function DieLine() As CorelDRAW.ShapeRange
         Dim layers = CType(DRAW.ActivePage.Layers, IEnumerable(Of CorelDRAW.Layer))
         For Each chosen In {layers.Where(Function(l) l.Name = "尺寸台紙"), layers.Where(Function(l) l.Name = "製稿圖層"), layers}
             Dim shapes As New CorelDRAW.ShapeRange(chosen.SelectMany(Function(l) l.Shapes).ToList())
             If shapes.SizeWidth > 0 Then Return shapes
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>The points of every shape of the range, rounded, as one text.</summary>
+    Friend Shared Function Points(range As CorelDRAW.ShapeRange) As String
+        Return String.Join(";", range.Items.SelectMany(Function(s) s.Points()).Select(Function(p) Math.Round(p(0), 3) & "," & Math.Round(p(1), 3)))
     End Function
 
     Private Shared Function DrawDieLine(fm As frmBase) As CorelDRAW.ShapeRange
@@ -198,7 +204,7 @@ Public Class DrawingTests
             Dim fm As frmBase = Open("盒型", entry)
             Dim die = DrawDieLine(fm)
             fm.Close()
-            shapes.Add(String.Join(";", die.Items.SelectMany(Function(s) s.Points()).Select(Function(p) Math.Round(p(0), 3) & "," & Math.Round(p(1), 3))))
+            shapes.Add(Points(die))
         Next
         Assert.Equal(shapes.Count, shapes.Distinct().Count())
     End Sub
