@@ -140,4 +140,10 @@ Public Class OptionTests
             Assert.Equal(If(edition = 3, 3, 2), drawn(3))
         Next
     End Sub
+
+    ''' <summary>With no edition left (a trial run out), a drawing form tells so as it opens and ends the program.</summary>
+    <Fact>
+    Public Sub NoEditionEndsTheProgramAsAFormOpens()
+        Assert.Equal("", RunAlone("盒型", "雙蓋盒1", "0"))
+    End Sub
 End Class

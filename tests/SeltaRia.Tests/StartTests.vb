@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Windows.Forms
 
 ''' <summary>
@@ -97,18 +96,9 @@ Public Class StartTests
     <Fact>
     Public Sub LanguageChosenIsKeptForTheNextStart()
         ' Choosing a language ends the program, so each run is a process of its own.
-        Assert.Equal("", RunAlone("英文"))
+        Assert.Equal("", RunAlone("語言", "英文"))
         Assert.Equal("en-US 英文", RunAlone("start"))
-        Assert.Equal("", RunAlone("自動偵測"))
+        Assert.Equal("", RunAlone("語言", "自動偵測"))
         Assert.Equal(Globalization.CultureInfo.CurrentUICulture.Name & " 自動偵測", RunAlone("start"))
     End Sub
-
-    ''' <summary>Runs LanguageRun with the argument given; returns what it wrote, after it ended with exit code 0.</summary>
-    Private Shared Function RunAlone(argument As String) As String
-        Dim run = Process.Start(New ProcessStartInfo("mono", """" & New Uri(GetType(LanguageRun).Assembly.CodeBase).LocalPath & """ " & argument) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim output = run.StandardOutput.ReadToEnd()
-        run.WaitForExit()
-        Assert.Equal(0, run.ExitCode)
-        Return output
-    End Function
 End Class
