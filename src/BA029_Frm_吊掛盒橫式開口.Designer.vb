@@ -14,6 +14,7 @@ Partial Class BA029_Frm_吊掛盒橫式開口
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BA029_Frm_吊掛盒橫式開口))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtSL = New System.Windows.Forms.TextBox
@@ -25,50 +26,32 @@ Partial Class BA029_Frm_吊掛盒橫式開口
         Me.txtHang = New System.Windows.Forms.TextBox
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
-        Me.Label1.Location = New System.Drawing.Point(12, 27)
+        resources.ApplyResources(Me.Label1, "Label1")
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.Text = "長 (mm)"
-        Me.txtSL.Location = New System.Drawing.Point(140, 24)
+        resources.ApplyResources(Me.txtSL, "txtSL")
         Me.txtSL.Name = "txtSL"
-        Me.txtSL.Size = New System.Drawing.Size(80, 20)
-        Me.txtSL.Text = "100"
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.txtSL)
-        Me.Label2.Location = New System.Drawing.Point(12, 55)
+        resources.ApplyResources(Me.Label2, "Label2")
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.Text = "寬 (mm)"
-        Me.txtSW.Location = New System.Drawing.Point(140, 52)
+        resources.ApplyResources(Me.txtSW, "txtSW")
         Me.txtSW.Name = "txtSW"
-        Me.txtSW.Size = New System.Drawing.Size(80, 20)
-        Me.txtSW.Text = "30"
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtSW)
-        Me.Label3.Location = New System.Drawing.Point(12, 83)
+        resources.ApplyResources(Me.Label3, "Label3")
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.Text = "高 (mm)"
-        Me.txtSH.Location = New System.Drawing.Point(140, 80)
+        resources.ApplyResources(Me.txtSH, "txtSH")
         Me.txtSH.Name = "txtSH"
-        Me.txtSH.Size = New System.Drawing.Size(80, 20)
-        Me.txtSH.Text = "60"
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.txtSH)
-        Me.Label4.Location = New System.Drawing.Point(12, 111)
+        resources.ApplyResources(Me.Label4, "Label4")
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.Text = "吊卡 (mm)"
-        Me.txtHang.Location = New System.Drawing.Point(140, 108)
+        resources.ApplyResources(Me.txtHang, "txtHang")
         Me.txtHang.Name = "txtHang"
-        Me.txtHang.Size = New System.Drawing.Size(80, 20)
-        Me.txtHang.Text = "30"
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.txtHang)
-        Me.GroupBox1.Location = New System.Drawing.Point(320, 70)
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(310, 148)
-        Me.GroupBox1.Text = "尺寸"
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "BA029_Frm_吊掛盒橫式開口"
         Me.GroupBox1.ResumeLayout(False)

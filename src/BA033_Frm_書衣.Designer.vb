@@ -14,6 +14,7 @@ Partial Class BA033_Frm_書衣
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BA033_Frm_書衣))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtSW = New System.Windows.Forms.TextBox
@@ -25,50 +26,32 @@ Partial Class BA033_Frm_書衣
         Me.txtFlap = New System.Windows.Forms.TextBox
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
-        Me.Label1.Location = New System.Drawing.Point(12, 27)
+        resources.ApplyResources(Me.Label1, "Label1")
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.Text = "書寬 (mm)"
-        Me.txtSW.Location = New System.Drawing.Point(140, 24)
+        resources.ApplyResources(Me.txtSW, "txtSW")
         Me.txtSW.Name = "txtSW"
-        Me.txtSW.Size = New System.Drawing.Size(80, 20)
-        Me.txtSW.Text = "148"
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.txtSW)
-        Me.Label2.Location = New System.Drawing.Point(12, 55)
+        resources.ApplyResources(Me.Label2, "Label2")
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.Text = "書高 (mm)"
-        Me.txtSH.Location = New System.Drawing.Point(140, 52)
+        resources.ApplyResources(Me.txtSH, "txtSH")
         Me.txtSH.Name = "txtSH"
-        Me.txtSH.Size = New System.Drawing.Size(80, 20)
-        Me.txtSH.Text = "210"
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtSH)
-        Me.Label3.Location = New System.Drawing.Point(12, 83)
+        resources.ApplyResources(Me.Label3, "Label3")
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(120, 20)
-        Me.Label3.Text = "書背 (mm)"
-        Me.txtSB.Location = New System.Drawing.Point(140, 80)
+        resources.ApplyResources(Me.txtSB, "txtSB")
         Me.txtSB.Name = "txtSB"
-        Me.txtSB.Size = New System.Drawing.Size(80, 20)
-        Me.txtSB.Text = "15"
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.txtSB)
-        Me.Label4.Location = New System.Drawing.Point(12, 111)
+        resources.ApplyResources(Me.Label4, "Label4")
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(120, 20)
-        Me.Label4.Text = "摺口 (mm)"
-        Me.txtFlap.Location = New System.Drawing.Point(140, 108)
+        resources.ApplyResources(Me.txtFlap, "txtFlap")
         Me.txtFlap.Name = "txtFlap"
-        Me.txtFlap.Size = New System.Drawing.Size(80, 20)
-        Me.txtFlap.Text = "80"
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.txtFlap)
-        Me.GroupBox1.Location = New System.Drawing.Point(320, 70)
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(310, 148)
-        Me.GroupBox1.Text = "尺寸"
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "BA033_Frm_書衣"
         Me.GroupBox1.ResumeLayout(False)

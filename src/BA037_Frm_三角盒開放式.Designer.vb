@@ -14,6 +14,7 @@ Partial Class BA037_Frm_三角盒開放式
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BA037_Frm_三角盒開放式))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtSW = New System.Windows.Forms.TextBox
@@ -21,30 +22,20 @@ Partial Class BA037_Frm_三角盒開放式
         Me.txtSH = New System.Windows.Forms.TextBox
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
-        Me.Label1.Location = New System.Drawing.Point(12, 27)
+        resources.ApplyResources(Me.Label1, "Label1")
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(120, 20)
-        Me.Label1.Text = "邊長 (mm)"
-        Me.txtSW.Location = New System.Drawing.Point(140, 24)
+        resources.ApplyResources(Me.txtSW, "txtSW")
         Me.txtSW.Name = "txtSW"
-        Me.txtSW.Size = New System.Drawing.Size(80, 20)
-        Me.txtSW.Text = "60"
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.txtSW)
-        Me.Label2.Location = New System.Drawing.Point(12, 55)
+        resources.ApplyResources(Me.Label2, "Label2")
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(120, 20)
-        Me.Label2.Text = "高 (mm)"
-        Me.txtSH.Location = New System.Drawing.Point(140, 52)
+        resources.ApplyResources(Me.txtSH, "txtSH")
         Me.txtSH.Name = "txtSH"
-        Me.txtSH.Size = New System.Drawing.Size(80, 20)
-        Me.txtSH.Text = "100"
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtSH)
-        Me.GroupBox1.Location = New System.Drawing.Point(320, 70)
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(310, 92)
-        Me.GroupBox1.Text = "尺寸"
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "BA037_Frm_三角盒開放式"
         Me.GroupBox1.ResumeLayout(False)
