@@ -558,21 +558,14 @@ Namespace Global.CorelDRAW
         End Function
     End Class
 
-    ''' <summary>A page's layers, found by name.</summary>
-    Public Class LayerList
-        Implements IEnumerable(Of Layer)
-        Private ReadOnly Items As New List(Of Layer)
-        Public Sub Add(l As Layer)
-            Items.Add(l)
+    ''' <summary>Items in the order added: a page's layers, a document's pages.</summary>
+    Public MustInherit Class ItemList(Of T)
+        Implements IEnumerable(Of T)
+        Protected ReadOnly Items As New List(Of T)
+        Public Sub Add(item As T)
+            Items.Add(item)
         End Sub
-        Default Public ReadOnly Property Item(name As String) As Layer
-            Get
-                Dim l = Items.Find(Function(x) x.Name = name)
-                If l Is Nothing Then Throw New ArgumentException("No layer named " & name)
-                Return l
-            End Get
-        End Property
-        Public Function GetEnumerator() As IEnumerator(Of Layer) Implements IEnumerable(Of Layer).GetEnumerator
+        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
             Return Items.GetEnumerator()
         End Function
         Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -580,13 +573,21 @@ Namespace Global.CorelDRAW
         End Function
     End Class
 
+    ''' <summary>A page's layers, found by name.</summary>
+    Public Class LayerList
+        Inherits ItemList(Of Layer)
+        Default Public ReadOnly Property Item(name As String) As Layer
+            Get
+                Dim l = Items.Find(Function(x) x.Name = name)
+                If l Is Nothing Then Throw New ArgumentException("No layer named " & name)
+                Return l
+            End Get
+        End Property
+    End Class
+
     ''' <summary>A document's pages, counted from 1.</summary>
     Public Class PageList
-        Implements IEnumerable(Of Page)
-        Private ReadOnly Items As New List(Of Page)
-        Public Sub Add(p As Page)
-            Items.Add(p)
-        End Sub
+        Inherits ItemList(Of Page)
         Public ReadOnly Property Count As Integer
             Get
                 Return Items.Count
@@ -597,12 +598,6 @@ Namespace Global.CorelDRAW
                 Return Items(index - 1)
             End Get
         End Property
-        Public Function GetEnumerator() As IEnumerator(Of Page) Implements IEnumerable(Of Page).GetEnumerator
-            Return Items.GetEnumerator()
-        End Function
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Items.GetEnumerator()
-        End Function
     End Class
 
     Public Class MasterPage
