@@ -21,7 +21,7 @@ Public Class BA009_Frm_插底湖底斜邊盒
         Dim Slant As Single = Val(txtSlant.Text) / 10, Lid As Single = Math.Sqrt(SW ^ 2 + Slant ^ 2)
         Dim InsertSize As Single = 取得糊邊尺寸(SW)
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Lid + InsertSize + SW * 1.5 + 2)
-        Dim P() As Single = {1 + InsertSize, 1 + InsertSize + SL, 1 + InsertSize + SL + SW, 1 + InsertSize + SL * 2 + SW, 1 + InsertSize + (SL + SW) * 2}
+        Dim P() As Single = 四面位置(InsertSize)
         Dim Y0 As Single = 1 + SW * 1.5
         AX(0) = P(0) : AY(0) = Y0
         AX(1) = P(0) : AY(1) = Y0 + SH - Slant
@@ -49,10 +49,8 @@ Public Class BA009_Frm_插底湖底斜邊盒
         End If
         刀版完成(0)
         新刀線()
-        For i As Short = 1 To 3
-            KX(1) = P(i) : KY(1) = Y0 : KX(2) = P(i) : KY(2) = If(i = 1, AY(1), Y0 + SH)
-            LineGO1(KX, KY, 1, 2, 1)
-        Next
+        直線(Y0, AY(1), P(1))
+        直線(Y0, Y0 + SH, P(2), P(3))
         KX(1) = P(0) : KY(1) = Y0 : KX(2) = P(4) : KY(2) = Y0
         KX(3) = P(0) : KY(3) = Y0 : KX(4) = P(0) : KY(4) = AY(1)
         LineGO1(KX, KY, 1, 2, 1)

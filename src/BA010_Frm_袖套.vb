@@ -2,7 +2,7 @@
 ''' BA010 袖套: a sleeve of four panels (SL, SW, SL, SW) SH high with a glue flap, open at both ends.
 ''' </summary>
 Public Class BA010_Frm_袖套
-    Dim AX(10), AY(10), KX(10), KY(10) As Single
+    Dim AX(10), AY(10) As Single
 
     Private Sub BA010_Frm_袖套_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         版本限制(Me)
@@ -27,10 +27,7 @@ Public Class BA010_Frm_袖套
         ' The creases: the glue flap's edge and the three panel edges between the ends.
         新刀線()
         Dim P() As Single = {AX(0), AX(0) + SL, AX(0) + SL + SW, AX(0) + SL * 2 + SW}
-        For i As Short = 0 To 3
-            KX(1) = P(i) : KY(1) = AY(0) : KX(2) = P(i) : KY(2) = 1
-            LineGO1(KX, KY, 1, 2, 1)
-        Next
+        直線(AY(0), 1, P)
         刀版完成(1)
         刀版選項(Me, AX(0) - InsertSize, 1, AX(1), AY(0), P)
         Me.WindowState = FormWindowState.Minimized

@@ -20,7 +20,7 @@ Public Class BA029_Frm_吊掛盒橫式開口
         Dim Hang As Single = Val(txtHang.Text) / 10, InsertSize As Single = 取得糊邊尺寸(SW)
         Dim Lid As Single = SL + InsertSize
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Math.Max(Lid, Hang * 2) + Lid + 2)
-        Dim P() As Single = {1 + InsertSize, 1 + InsertSize + SL, 1 + InsertSize + SL + SW, 1 + InsertSize + SL * 2 + SW, 1 + InsertSize + (SL + SW) * 2}
+        Dim P() As Single = 四面位置(InsertSize)
         Dim Y0 As Single = 1 + Lid, YT As Single = Y0 + SH
         ' Top edge: front, the lid on the first side, the hanger on the back, the last side.
         AX(0) = P(0) : AY(0) = Y0 : AX(1) = P(0) : AY(1) = YT : AX(2) = P(1) : AY(2) = YT
@@ -40,10 +40,7 @@ Public Class BA029_Frm_吊掛盒橫式開口
         PastSide(P(0), YT, SH, InsertSize, "L")
         刀版完成(0)
         新刀線()
-        For i As Short = 0 To 3
-            KX(9) = P(i) : KY(9) = Y0 : KX(10) = P(i) : KY(10) = YT
-            LineGO1(KX, KY, 9, 10, 1)
-        Next
+        直線(Y0, YT, P(0), P(1), P(2), P(3))
         For i As Short = 1 To 7 Step 2
             LineGO1(KX, KY, i, i + 1, 1)
         Next

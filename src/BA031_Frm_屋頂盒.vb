@@ -20,7 +20,7 @@ Public Class BA031_Frm_屋頂盒
         Dim Roof As Single = Val(txtRoof.Text) / 10, InsertSize As Single = 取得糊邊尺寸(SW)
         Dim Slope As Single = Math.Sqrt(Roof ^ 2 + (SW / 2) ^ 2)
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Slope + Roof / 2 + SW * 1.5 + 2)
-        Dim P() As Single = {1 + InsertSize, 1 + InsertSize + SL, 1 + InsertSize + SL + SW, 1 + InsertSize + SL * 2 + SW, 1 + InsertSize + (SL + SW) * 2}
+        Dim P() As Single = 四面位置(InsertSize)
         Dim Y0 As Single = 1 + SW * 1.5, YT As Single = Y0 + SH
         ' The top: front slope, gable, back slope with its handle, gable.
         AX(0) = P(0) : AY(0) = Y0
@@ -41,10 +41,7 @@ Public Class BA031_Frm_屋頂盒
         InsertdowA(P(0), Y0, 0, SL, SW, SH, SeltaRia1.B_Size, 0)
         刀版完成(0)
         新刀線()
-        For i As Short = 0 To 3
-            KX(1) = P(i) : KY(1) = Y0 : KX(2) = P(i) : KY(2) = YT
-            LineGO1(KX, KY, 1, 2, 1)
-        Next
+        直線(Y0, YT, P(0), P(1), P(2), P(3))
         KX(1) = P(0) : KY(1) = Y0 : KX(2) = P(4) : KY(2) = Y0
         KX(3) = P(0) : KY(3) = YT : KX(4) = P(4) : KY(4) = YT
         KX(5) = P(2) : KY(5) = YT + Slope : KX(6) = P(3) : KY(6) = YT + Slope

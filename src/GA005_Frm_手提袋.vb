@@ -20,7 +20,7 @@ Public Class GA005_Frm_手提袋
         Dim Top As Single = Val(txtTop.Text) / 10, Bottom As Single = SW * 0.6
         Dim InsertSize As Single = 取得糊邊尺寸(SW)
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Top + Bottom + 2)
-        Dim P() As Single = {1 + InsertSize, 1 + InsertSize + SL, 1 + InsertSize + SL + SW, 1 + InsertSize + SL * 2 + SW, 1 + InsertSize + (SL + SW) * 2}
+        Dim P() As Single = 四面位置(InsertSize)
         Dim Y0 As Single = 1 + Bottom, YT As Single = Y0 + SH + Top
         AX(0) = P(0) : AY(0) = YT
         AX(1) = P(4) : AY(1) = YT
@@ -30,16 +30,10 @@ Public Class GA005_Frm_手提袋
         LineGO1(AX, AY, 0, 4, 0)
         PastSide(P(0), YT, SH + Top + Bottom, InsertSize, "L")
         ' The bottom flaps are cut apart up to the bottom crease.
-        For i As Short = 1 To 3
-            KX(1) = P(i) : KY(1) = 1 : KX(2) = P(i) : KY(2) = Y0
-            LineGO1(KX, KY, 1, 2, 0)
-        Next
+        直線(1, Y0, P(1), P(2), P(3))
         刀版完成(0)
         新刀線()
-        For i As Short = 0 To 3
-            KX(1) = P(i) : KY(1) = Y0 : KX(2) = P(i) : KY(2) = YT
-            LineGO1(KX, KY, 1, 2, 1)
-        Next
+        直線(Y0, YT, P(0), P(1), P(2), P(3))
         KX(1) = P(0) : KY(1) = Y0 : KX(2) = P(4) : KY(2) = Y0
         KX(3) = P(0) : KY(3) = Y0 + SH : KX(4) = P(4) : KY(4) = Y0 + SH
         LineGO1(KX, KY, 1, 2, 1)

@@ -3,7 +3,6 @@
 ''' and SH high either side of the spine, creased at the spine.
 ''' </summary>
 Public Class HA001_Frm_卷宗夾標準型
-    Dim AX(10), AY(10), KX(10), KY(10) As Single
 
     Private Sub HA001_Frm_卷宗夾標準型_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         版本限制(Me)
@@ -18,20 +17,14 @@ Public Class HA001_Frm_卷宗夾標準型
         SW = Val(txtSW.Text) / 10 : SH = Val(txtSH.Text) / 10
         Dim Spine As Single = Val(txtSB.Text) / 10
         刀版開始(SW * 2 + Spine + 2, SH + 2)
-        AX(0) = 1 : AY(0) = 1
-        AX(1) = AX(0) : AY(1) = AY(0) + SH
-        AX(2) = AX(0) + SW * 2 + Spine : AY(2) = AY(1)
-        AX(3) = AX(2) : AY(3) = AY(0)
-        AX(4) = AX(0) : AY(4) = AY(0)
-        LineGO1(AX, AY, 0, 4, 0)
+        Dim X2 As Single = 1 + SW * 2 + Spine, Y2 As Single = 1 + SH
+        矩形(1, 1, X2, Y2)
         刀版完成(0)
         新刀線()
-        KX(1) = AX(0) + SW : KY(1) = AY(0) : KX(2) = KX(1) : KY(2) = AY(1)
-        KX(3) = KX(1) + Spine : KY(3) = AY(0) : KX(4) = KX(3) : KY(4) = AY(1)
-        LineGO1(KX, KY, 1, 2, 1)
-        If Spine > 0 Then LineGO1(KX, KY, 3, 4, 1)
+        直線(1, Y2, 1 + SW)
+        If Spine > 0 Then 直線(1, Y2, 1 + SW + Spine)
         刀版完成(1)
-        刀版選項(Me, AX(0), AY(0), AX(2), AY(1), KX(1), KX(3))
+        刀版選項(Me, 1, 1, X2, Y2, 1 + SW, 1 + SW + Spine)
         Me.WindowState = FormWindowState.Minimized
     End Sub
 End Class

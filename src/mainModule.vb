@@ -244,6 +244,31 @@ Partial Module mainModule
         DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate()
         新刀線()
     End Sub
+    ''' <summary>
+    ''' The x of a four-panel box's edges from a glue flap InsertSize wide at x = 1: front SL, side
+    ''' SW, back SL, side SW, and the far end.
+    ''' </summary>
+    Public Function 四面位置(ByVal InsertSize As Single) As Single()
+        Dim X0 As Single = 1 + InsertSize
+        Return {X0, X0 + SeltaRia1.SL, X0 + SeltaRia1.SL + SeltaRia1.SW, X0 + SeltaRia1.SL * 2 + SeltaRia1.SW, X0 + (SeltaRia1.SL + SeltaRia1.SW) * 2}
+    End Function
+    ''' <summary>
+    ''' Upright lines from Y1 to Y2 at each X, appended to crv.
+    ''' </summary>
+    Public Sub 直線(ByVal Y1 As Single, ByVal Y2 As Single, ByVal ParamArray X() As Single)
+        Dim LineX(2), LineY(2) As Single
+        For Each At As Single In X
+            LineX(1) = At : LineY(1) = Y1 : LineX(2) = At : LineY(2) = Y2
+            LineGO1(LineX, LineY, 1, 2, 0)
+        Next
+    End Sub
+    ''' <summary>
+    ''' A rectangle from (X1, Y1) up to (X1, Y2), across to X2 and back, appended to crv.
+    ''' </summary>
+    Public Sub 矩形(ByVal X1 As Single, ByVal Y1 As Single, ByVal X2 As Single, ByVal Y2 As Single)
+        Dim LineX() As Single = {X1, X1, X2, X2, X1}, LineY() As Single = {Y1, Y2, Y2, Y1, Y1}
+        LineGO1(LineX, LineY, 0, 4, 0)
+    End Sub
     Public Sub 新刀線()
         crv = DRAW.ActiveDocument.CreateCurve
         sX = DRAW.ActiveLayer.CreateLineSegment(0, 0, 0, 0)
