@@ -227,20 +227,12 @@ Namespace Global.CorelDRAW
         Public ReadOnly Curve As New Curve()
         Public ReadOnly Shapes As New List(Of Shape)
         Public Layer As Layer
-        Private mSelected As Boolean
+        Public Selected As Boolean
 
         Public Sub New(layer As Layer)
             Me.Layer = layer
             Curve.Owner = Me
         End Sub
-        Public Property Selected As Boolean
-            Get
-                Return mSelected
-            End Get
-            Set(value As Boolean)
-                mSelected = value
-            End Set
-        End Property
         Friend Sub Changed()
             If Layer IsNot Nothing Then Layer.Page.Document.Save()
         End Sub
