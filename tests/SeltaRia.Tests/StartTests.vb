@@ -76,10 +76,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub RegistrationTellsAKeyIsRefusedAndTheProgramStaysUnregistered()
-        Dim start = DrawingTests.Start("資訊", "註冊資訊")
-        SeltaRia1.SoftFunction = 0
-        start.執行()
-        Dim registration = Application.OpenForms.OfType(Of 註冊frm)().Single()
+        Dim registration As 註冊frm = DrawingTests.Open("資訊", "註冊資訊", 0)
         registration.TextBox1.Text = "1234-5678-9012"
         Dim said = DrawingTests.Answering(AddressOf registration.Button1.PerformClick, Sub(message) message.Close())
         Assert.Equal("尚未註冊", said)
