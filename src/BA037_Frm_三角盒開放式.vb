@@ -32,10 +32,7 @@ Public Class BA037_Frm_三角盒開放式
         刀版完成(0)
         新刀線()
         Dim P() As Single = {AX(0), AX(0) + SW, AX(0) + SW * 2}
-        For i As Short = 0 To 2
-            KX(1) = P(i) : KY(1) = AY(0) : KX(2) = P(i) : KY(2) = AY(2)
-            LineGO1(KX, KY, 1, 2, 1)
-        Next
+        直線(AY(0), AY(2), P)
         KX(1) = AX(5) : KY(1) = AY(5) : KX(2) = AX(3) : KY(2) = AY(3)
         LineGO1(KX, KY, 1, 2, 1)
         刀版完成(1)
