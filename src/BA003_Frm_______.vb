@@ -182,7 +182,6 @@ Public Class BA003_Frm_上掀式展示盒
             ' Example: SH 5 and Ply 0.05 give Dezx 1, a divisor of 5 - 1.05 = 3.95 and n of about
             ' 0.253.
             n = Dezx * Dezx / (SH - (Ply + Dezx))
-            Call SetOutLineColor(0, sX)
 
 
             Sy = Ax(2) : Ty = Ay(2) : dz2 = Dezx - n : dz1 = Dezx
@@ -196,6 +195,7 @@ Public Class BA003_Frm_上掀式展示盒
             DX(4) = Ax(0) + SL - (Ply * 2 * 2) : DY(4) = bx2
             Lx(13) = DX(4) : Ly(13) = DY(4)
             sX = DRAW.ActiveLayer.CreateLineSegment(Ax(1), Ay(1), Ax(1), Ay(1))
+            Call SetOutLineColor(0, sX)
             Call 內插型前蓋(Ax(1), Ay(1), Ply)
             SizeX(2) = DX(4) : Sizey(2) = DY(4)
         End If

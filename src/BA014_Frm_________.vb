@@ -418,6 +418,7 @@ Public Class BA014_Frm_開窗蓋盒上蓋對摺
         End If
         If SL1 <= 0 Or SW1 <= 0 Then
             MsgBox(My.Resources.開窗尺寸不能為零, vbOKOnly)
+            Exit Sub
         End If
 
         '出血位置

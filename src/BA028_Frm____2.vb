@@ -314,7 +314,7 @@ Public Class BA028_Frm_本稽盒2
     End Sub
 
     Private Sub 三角盒frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = My.Resources.畚箕盒I
+        Me.Text = My.Resources.畚箕盒II
         PictureBox1.Image = My.Resources.PIC_畚箕盒平面圖型2
     End Sub
 

@@ -205,7 +205,7 @@ Public Class BA035_Frm_歐式信封
         Y(1) = Y1(11)
         ' Corners passed are point 1 (body top-left) and point 11 (body bottom-right), spanning x0
         ' by y0.
-        Call 方塊(X(0), Y(0), X(1), Y(1), 0)
+        Call 方塊(X(0), Y(0), X(1), Y(1), 1)
 
         '刷成白色
 

@@ -273,7 +273,7 @@ Public Class GA004_Frm_隔板襯底
             MsgBox(My.Resources.裡面的深度)
             Exit Sub
         End If
-        If (Val(TextBox2.Text) - Val(TextBox5.Text)) / 10 < 1 Then
+        If (Val(TextBox1.Text) - Val(TextBox4.Text)) / 10 < 1 Then
             MsgBox(My.Resources.裡面的寬度)
             Exit Sub
         End If

@@ -32,11 +32,11 @@ Public Class OA001_Frm_摺頁型錄
             Me.WindowState = FormWindowState.Minimized
             摺頁型錄()
         ElseIf Val(TextBox3.Text) < 3 Then
-            MsgBox("包摺必須三片以上")
+            MsgBox("包摺必須三片以上") : Exit Sub
         ElseIf Val(TextBox3.Text) > 12 Then
-            MsgBox("超過12片摺起來會有皺摺")
+            MsgBox("超過12片摺起來會有皺摺") : Exit Sub
         ElseIf Val(TextBox3.Text) Mod 3 <> 0 Then
-            MsgBox("包摺片數必須3的倍數")
+            MsgBox("包摺片數必須3的倍數") : Exit Sub
         Else 'RadioButton6
             ' The form is minimized only after the count passes, so the message boxes above appear
             ' over a visible form.

@@ -20,20 +20,22 @@ Public Class CheckTests
     <InlineData("盒型", "開窗蓋盒", "TextBoxSL", "1000", "開窗尺寸必須")>
     <InlineData("盒型", "開窗蓋盒", "TextBoxSW", "0", "開窗尺寸不能為零")>
     <InlineData("盒型", "開窗蓋盒上蓋對摺", "TextBoxSW", "1000", "開窗尺寸必須")>
+    <InlineData("盒型", "開窗蓋盒上蓋對摺", "TextBoxSW", "0", "開窗尺寸不能為零")>
     <InlineData("盒型", "天地蓋盒標準型", "TextBox3", "5", "寬度 跟 深度不能小於18mm, 高度不能小於10mm")>
     <InlineData("緩衝包材", "左右支架型二", "TextBox1", "1000", "凹槽寬度")>
     <InlineData("緩衝包材", "左右支架型三", "TextBox1", "1000", "凹槽寬度")>
     <InlineData("緩衝包材", "盒內襯底", "TextBox6", "1000", "裡面的高度")>
     <InlineData("緩衝包材", "盒內襯底", "TextBox5", "1000", "裡面的深度")>
+    <InlineData("緩衝包材", "盒內襯底", "TextBox4", "100", "裡面的寬度")>
     <InlineData("型錄", "摺頁型錄", "TextBox3", "2", "包摺必須三片以上", "RadioButton6")>
     <InlineData("型錄", "摺頁型錄", "TextBox3", "15", "超過12片摺起來會有皺摺", "RadioButton6")>
     <InlineData("型錄", "摺頁型錄", "TextBox3", "4", "包摺片數必須3的倍數", "RadioButton6")>
     <InlineData("其他", "物件裁切線", "TextBox2", "3", "請在DRAW內選取一個要製作裁切線的方塊。")>
     Public Sub WhatAFormCannotDrawIsToldAndNotDrawn(tab As String, entry As String, box As String, value As String, message As String, Optional choice As String = Nothing)
         Dim fm As frmBase = DrawingTests.Open(tab, entry)
-        ' An open drawing with its layers and nothing selected.
+        ' An open drawing with nothing on it and nothing selected; 裝瓶盒 activates its layer even when it draws nothing.
         OpenDRAW()
-        SetNewPage()
+        If entry = "裝瓶盒" Then SetNewPage() Else DRAW.CreateDocument()
         Dim doc = DRAW.ActiveDocument
         If choice IsNot Nothing Then CType(fm.Controls.Find(choice, True).Single(), RadioButton).Checked = True
         fm.Controls.Find(box, True).Single().Text = value

@@ -170,6 +170,7 @@ Public Class DrawingTests
     <InlineData("其他", "光碟圓標", "TextBox1", 0.5, 0.5)>
     Public Sub EachJobDrawsItsDieLineToTheSizeEntered(tab As String, entry As String, box As String, growsX As Double, growsY As Double)
         Dim fm As frmBase = Open(tab, entry)
+        Assert.Equal(entry, fm.Text)
         Dim before = DrawDieLine(fm)
         Assert.True(before.SizeWidth > 0 And before.SizeHeight > 0)
         Dim size = fm.Controls.Find(box, True).Single()
@@ -207,6 +208,16 @@ Public Class DrawingTests
             shapes.Add(Points(die))
         Next
         Assert.Equal(shapes.Count, shapes.Distinct().Count())
+    End Sub
+
+    ''' <summary>Drawn first in a session, before any other shape, 上掀式展示盒內插型 still draws its die-line.</summary>
+    <Fact>
+    Public Sub InnerInsertDisplayBoxDrawsAsTheFirstDrawing()
+        Dim fm As frmBase = Open("盒型", "上掀式展示盒內插型")
+        Module1.sX = Nothing
+        Dim die = DrawDieLine(fm)
+        fm.Close()
+        Assert.True(die.SizeWidth > 0)
     End Sub
 
     <Fact>
