@@ -177,7 +177,7 @@ Public Class BA019_Frm_三角盒
         FrameW = SW * 3 + x + 2     '            成品左右至左右
         ' Panel height plus both triangles plus a margin of 1 at top and bottom.
         FrameL = SH + PointA_Y * 2 + 2   '           成品長
-        PointB1_X = SH + SW - 1         '成品深至中心
+        PointB1_X = SH + PointA_Y + 1         '成品深至中心
         ' Leaves room for the left panel (SW), the 1.5 glue tab and a margin of 1, so AX(34) lands
         ' at 1.
         OriginX = SW + 1 + x          '   縫份

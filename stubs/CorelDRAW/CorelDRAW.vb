@@ -445,7 +445,10 @@ Namespace Global.CorelDRAW
         Public Function SelectableShapes(name As String) As Shape
             Return Shapes.Find(Function(s) s.Name = name)
         End Function
+        ''' <summary>Adds a shape that is created; it becomes the selection, replacing the one before.</summary>
         Friend Function Add(s As Shape) As Shape
+            Page.Document.AllShapes().ForEach(Sub(o) o.Selected = False)
+            s.Selected = True
             Shapes.Add(s)
             s.Changed()
             Return s

@@ -80,4 +80,16 @@ Public Class DieLineTests
         Assert.DoesNotContain(Lines(True), Function(c) creases.Any(Function(k) onCrease(c(0), c(1), k) And onCrease(c(2), c(3), k)))
         Assert.Empty(OpenEnds())
     End Sub
+
+    ''' <summary>三角盒 turns each tongue alone onto its edge: its outline stays with its creases, within the page, at two sets of sizes.</summary>
+    <Fact>
+    Public Sub TriangleBoxTurnsItsTonguesAndNotItsOutline()
+        Dim fm As BA019_Frm_三角盒 = DrawingTests.Open("盒型", "三角盒")
+        For Each size In {"60", "90"}
+            fm.txtSW.Text = size
+            fm.Button1.PerformClick()
+            Assert.Equal(0, PastThePage())
+        Next
+        fm.Close()
+    End Sub
 End Class

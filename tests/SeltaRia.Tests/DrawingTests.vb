@@ -129,7 +129,7 @@ Public Class DrawingTests
     <InlineData("盒型", "開窗蓋盒上蓋對摺", "TextBoxL", 0, 1)>
     <InlineData("盒型", "立體摺邊盒", "TextBox1", 1, 0)>
     <InlineData("盒型", "裝瓶盒", "TextBox1", 0, 1)>
-    <InlineData("盒型", "三角盒", "txtSW", 3.25, 1.906)>
+    <InlineData("盒型", "三角盒", "txtSW", 3, 1.299)>
     <InlineData("盒型", "心形鎖盒插底型", "txtSL", 0, 1)>
     <InlineData("盒型", "心形鎖盒勾插底型", "txtSL", 0, 1)>
     <InlineData("盒型", "心形鎖盒蓋底型", "txtSL", 0, 1)>
