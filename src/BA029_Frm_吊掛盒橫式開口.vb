@@ -35,13 +35,15 @@ Public Class BA029_Frm_吊掛盒橫式開口
         ' Bottom edge: the lid on the last side, the others plain.
         UP_lid1(P(4), Y0, SW, SL, InsertSize, 0, 1, Kline_X, Kline_Y)
         KX(7) = Kline_X(1) : KY(7) = Kline_Y(1) : KX(8) = Kline_X(2) : KY(8) = Kline_Y(2)
+        ' The lids fold on their hinges.
+        KX(9) = P(1) : KY(9) = YT : KX(10) = P(2) : KY(10) = YT : KX(11) = P(3) : KY(11) = Y0 : KX(12) = P(4) : KY(12) = Y0
         AX(6) = P(3) : AY(6) = Y0 : AX(7) = P(0) : AY(7) = Y0
         LineGO1(AX, AY, 6, 7, 0)
         PastSide(P(0), YT, SH, InsertSize, "L")
         刀版完成(0)
         新刀線()
         直線(Y0, YT, P(0), P(1), P(2), P(3))
-        For i As Short = 1 To 7 Step 2
+        For i As Short = 1 To 11 Step 2
             LineGO1(KX, KY, i, i + 1, 1)
         Next
         刀版完成(1)

@@ -1430,36 +1430,49 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
     End Sub
     ''' <summary>
     ''' The arc of 標準圓弧 named by its corner: "左上" rises then turns right, "右上" turns right then
-    ''' falls, "左下" and "右下" run the other way round (LeftRadianNew's RL 0 to 3).
+    ''' falls, "右下" falls then turns left, "左下" turns left then rises (LeftRadianNew's RL 0 to 3).
     ''' </summary>
     Public Sub 標準弧度(ByVal X As Single, ByVal Y As Single, ByVal R As Single, ByVal ContralSiez As Single, ByVal Corner As String, ByVal Direction As Short)
-        LeftRadianNew(X, Y, R, ContralSiez, Array.IndexOf({"左上", "右上", "左下", "右下"}, Corner), Direction)
+        LeftRadianNew(X, Y, R, ContralSiez, Array.IndexOf({"左上", "右上", "右下", "左下"}, Corner), Direction)
     End Sub
     ''' <summary>
-    ''' A square tab W wide and H high from (X, Y), upward for UpDn 1 and downward for 0, appended
-    ''' to crv.
+    ''' A square tab W wide and H high from (X, Y), appended to crv: on a level edge running right,
+    ''' upward for UpDn 1 and downward for 0; on an upright edge, running up with the tab to the left
+    ''' for UpDn 2, running down with the tab to the right for 3.
     ''' </summary>
     Public Sub 左右方形舌扣(ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal UpDn As Integer)
         Dim LineX(5), LineY(5) As Single
-        Dim D As Single = If(UpDn = 1, 1, -1)
+        Dim D As Single = If(UpDn = 1 Or UpDn = 3, 1, -1)
         LineX(1) = X : LineY(1) = Y
-        LineX(2) = X : LineY(2) = Y + H * D
-        LineX(3) = X + W : LineY(3) = LineY(2)
-        LineX(4) = X + W : LineY(4) = Y
+        If UpDn >= 2 Then
+            LineX(2) = X + H * D : LineY(2) = Y
+            LineX(3) = LineX(2) : LineY(3) = Y - W * D
+            LineX(4) = X : LineY(4) = LineY(3)
+        Else
+            LineX(2) = X : LineY(2) = Y + H * D
+            LineX(3) = X + W : LineY(3) = LineY(2)
+            LineX(4) = X + W : LineY(4) = Y
+        End If
         LineGO1(LineX, LineY, 1, 4, 0)
     End Sub
     ''' <summary>
     ''' The slot that takes a tongue Tw wide: a cut centred on the edge SW long from (X, Y), its
-    ''' ends turned 0.1 toward the lid ("up" above the edge, "down" below). Appended to crv.
+    ''' ends turned 0.1 toward the lid ("up": the edge runs right and the lid lies above it;
+    ''' "down": it runs left and the lid lies below). Appended to crv; the creases of the edge on
+    ''' either side of the slot go to Kline 1 and 2, 3 and 4.
     ''' </summary>
     Public Sub ToungLineHolu1(ByVal X As Single, ByVal Y As Single, ByVal SW As Single, ByVal Tw As Single, ByVal UpDn As String)
         Dim LineX(5), LineY(5) As Single
         Dim D As Single = If(UpDn = "down", -1, 1)
-        LineX(1) = X + (SW - Tw) / 2 : LineY(1) = Y + 0.1 * D
+        LineX(1) = X + (SW - Tw) / 2 * D : LineY(1) = Y + 0.1 * D
         LineX(2) = LineX(1) : LineY(2) = Y
-        LineX(3) = LineX(1) + Tw : LineY(3) = Y
+        LineX(3) = LineX(1) + Tw * D : LineY(3) = Y
         LineX(4) = LineX(3) : LineY(4) = LineY(1)
         LineGO1(LineX, LineY, 1, 4, 0)
+        SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
+        SeltaRia1.Kline_X(2) = LineX(1) : SeltaRia1.Kline_Y(2) = Y
+        SeltaRia1.Kline_X(3) = LineX(3) : SeltaRia1.Kline_Y(3) = Y
+        SeltaRia1.Kline_X(4) = X + SW * D : SeltaRia1.Kline_Y(4) = Y
     End Sub
     ''' <summary>
     ''' The tuck lid of 標準上蓋 drawn upright: from (x, y) a side H high, the insert InsertSize deep
@@ -1497,7 +1510,7 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
             KX(1) = LineX(12) : KY(1) = LineY(2) - 0.1 * D
             KX(2) = LineX(15) : KY(2) = KY(1)
         Else
-            ToungLineHolu1(If(D > 0, x, LineX(7)), LineY(2), w, Tw, If(D > 0, "up", "down"))
+            ToungLineHolu1(x, LineY(2), w, Tw, If(D > 0, "up", "down"))
             KX(1) = LineX(13) : KY(1) = LineY(13)
             KX(2) = LineX(13) + (w - 1.6 - Tw) / 2 * D : KY(2) = LineY(13)
             KX(3) = LineX(16) : KY(3) = LineY(16)

@@ -1501,7 +1501,7 @@ Module Module1
     End Sub
     ''' <summary>
     ''' The tongue of TonugLine: from its base on the edge (y + TL for "up", y - TL for "down") to
-    ''' its tip at y, tw wide, the tip corners rounded by TR. The base crease goes to Kline 1 and 2.
+    ''' its tip at y, tw wide, the tip corners rounded by TR. The base crease goes to Kline 1 and 2, and 3 and 4.
     ''' The tongue is appended to crv, which is returned.
     ''' </summary>
     Function TongueBuckle(ByVal x As Single, ByVal y As Single, ByVal TL As Single, ByVal tw As Single, ByVal TR As Single, ByVal UpDown As String) As Object
@@ -1522,6 +1522,9 @@ Module Module1
         LineGO1(Lox, Loy, 5, 6, 0)
         SeltaRia1.Kline_X(1) = Lox(1) : SeltaRia1.Kline_Y(1) = Loy(1)
         SeltaRia1.Kline_X(2) = Lox(6) : SeltaRia1.Kline_Y(2) = Loy(6)
+        ' TonugLine1's callers read four points: 3 and 4 give the same crease, so none is left over from another part.
+        SeltaRia1.Kline_X(3) = Lox(1) : SeltaRia1.Kline_Y(3) = Loy(1)
+        SeltaRia1.Kline_X(4) = Lox(6) : SeltaRia1.Kline_Y(4) = Loy(6)
         Return crv
     End Function
     Sub TongueBuckle1(ByVal x As Single, ByVal y As Single, ByVal TL As Single, ByVal tw As Single, ByVal TR As Single, ByVal UpDown As String)

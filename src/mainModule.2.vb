@@ -32,15 +32,15 @@ Partial Module mainModule
         Return i
     End Function
     ''' <summary>
-    ''' A slot cut as one line L long from (X, Y), upward for HorV 0 and to the right otherwise,
+    ''' A slot cut as one line L long from (X, Y), downward for HorV 0 and to the right otherwise,
     ''' with a tick W long across each end. It is appended to crv.
     ''' </summary>
     Sub 單線插孔(ByVal X As Single, ByVal Y As Single, ByVal L As Single, ByVal W As Single, ByVal HorV As Integer)
         Dim P(10), Q(10) As Single
         If HorV = 0 Then
-            P(1) = X : Q(1) = Y : P(2) = X : Q(2) = Y + L
+            P(1) = X : Q(1) = Y : P(2) = X : Q(2) = Y - L
             P(3) = X - W / 2 : Q(3) = Y : P(4) = X + W / 2 : Q(4) = Y
-            P(5) = X - W / 2 : Q(5) = Y + L : P(6) = X + W / 2 : Q(6) = Y + L
+            P(5) = X - W / 2 : Q(5) = Y - L : P(6) = X + W / 2 : Q(6) = Y - L
         Else
             P(1) = X : Q(1) = Y : P(2) = X + L : Q(2) = Y
             P(3) = X : Q(3) = Y - W / 2 : P(4) = X : Q(4) = Y + W / 2

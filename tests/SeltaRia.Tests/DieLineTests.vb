@@ -41,20 +41,28 @@ Public Class DieLineTests
     End Function
 
     ''' <summary>
-    ''' The ends of cut lines that meet no other cut line, where more than one line joins: none where
-    ''' each outline is closed. A slit is one line alone, and has its two ends.
+    ''' The ends of cut lines that touch neither another cut line nor a crease: none where each outline is
+    ''' closed. Slots, cut lines that hang together no more than 0.3 across, keep their ends.
     ''' </summary>
     Friend Shared Function OpenEnds() As List(Of Double())
-        Dim cuts = Lines(True)
-        Dim meets = Function(a As Double(), b As Double()) Near(a(0), a(1), b(0), b(1)) Or Near(a(0), a(1), b(2), b(3)) Or Near(a(2), a(3), b(0), b(1)) Or Near(a(2), a(3), b(2), b(3)) Or
-                                                           Inside(a(0), a(1), b) Or Inside(a(2), a(3), b) Or Inside(b(0), b(1), a) Or Inside(b(2), b(3), a)
+        Dim cuts = Lines(True), creases = Lines(False)
+        Dim touches = Function(x As Double, y As Double, l As Double()) Near(x, y, l(0), l(1)) Or Near(x, y, l(2), l(3)) Or Inside(x, y, l)
+        Dim piece = Enumerable.Range(0, cuts.Count).ToArray()
+        Dim root As Func(Of Integer, Integer) = Function(i) If(piece(i) = i, i, root(piece(i)))
+        For i = 0 To cuts.Count - 1
+            For j = i + 1 To cuts.Count - 1
+                Dim a = cuts(i), b = cuts(j)
+                If touches(a(0), a(1), b) Or touches(a(2), a(3), b) Or touches(b(0), b(1), a) Or touches(b(2), b(3), a) Then piece(root(i)) = root(j)
+            Next
+        Next
         Dim ends As New List(Of Double())
-        For Each line In cuts
-            If Not cuts.Any(Function(o) o IsNot line AndAlso meets(line, o)) Then Continue For
-            For Each i In {0, 2}
-                Dim x = line(i), y = line(i + 1)
-                Dim joined = cuts.Sum(Function(o) If(o Is line, 0, If(Near(x, y, o(0), o(1)), 1, 0) + If(Near(x, y, o(2), o(3)), 1, 0) + If(Inside(x, y, o), 2, 0)))
-                If joined Mod 2 = 0 Then ends.Add({Math.Round(x, 2), Math.Round(y, 2)})
+        For i = 0 To cuts.Count - 1
+            Dim line = cuts(i), together = Enumerable.Range(0, cuts.Count).Where(Function(j) root(j) = root(i)).Select(Function(j) cuts(j)).ToList()
+            Dim xs = together.SelectMany(Function(l) New Double() {l(0), l(2)}), ys = together.SelectMany(Function(l) New Double() {l(1), l(3)})
+            If Math.Min(xs.Max() - xs.Min(), ys.Max() - ys.Min()) <= 0.3 Then Continue For
+            For Each k In {0, 2}
+                Dim x = line(k), y = line(k + 1)
+                If Not cuts.Any(Function(o) o IsNot line AndAlso touches(x, y, o)) And Not creases.Any(Function(c) touches(x, y, c)) Then ends.Add({Math.Round(x, 2), Math.Round(y, 2)})
             Next
         Next
         Return ends
@@ -91,5 +99,35 @@ Public Class DieLineTests
             Assert.Equal(0, PastThePage())
         Next
         fm.Close()
+    End Sub
+
+    ''' <summary>Whether the lines cover the line (x1, y1, x2, y2): its ends and the points between.</summary>
+    Friend Shared Function Covered(lines As List(Of Double()), line As Double()) As Boolean
+        Return Enumerable.Range(0, 9).All(Function(i) lines.Any(Function(l) Near(line(0) + (line(2) - line(0)) * i / 8, line(1) + (line(3) - line(1)) * i / 8, l(0), l(1)) Or
+                                                                     Near(line(0) + (line(2) - line(0)) * i / 8, line(1) + (line(3) - line(1)) * i / 8, l(2), l(3)) Or
+                                                                     Inside(line(0) + (line(2) - line(0)) * i / 8, line(1) + (line(3) - line(1)) * i / 8, l)))
+    End Function
+
+    ''' <summary>
+    ''' Tongues, slots and hinges where the points of each form put them, at its default sizes (cut and
+    ''' crease lines as x1,y1,x2,y2;…): 開窗蓋盒's slot runs across its tongue's height, 開窗蓋盒上蓋對摺's tongue
+    ''' stands on the lid side of its fold, 上掀式黏貼盒's slots lie in their lids' edges between creases,
+    ''' 吊掛盒橫式開口's lids fold on their hinges.
+    ''' </summary>
+    <Theory>
+    <InlineData("開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
+    <InlineData("開窗蓋盒上蓋對摺", "7.95,10,7.95,13;32.7,9.9,32.7,13.1", "8.9,6.5,8.9,16.5")>
+    <InlineData("上掀式黏貼盒", "15,3,17,3;15,19,17,19", "13,3,15,3;17,3,19,3;13,19,15,19;17,19,19,19")>
+    <InlineData("吊掛盒橫式開口", "", "12.5,18.5,15.5,18.5;25.5,12.5,28.5,12.5")>
+    Public Sub TonguesSlotsAndHingesStandWhereTheirPointsPutThem(entry As String, cuts As String, creases As String)
+        Dim fm As frmBase = DrawingTests.Open("盒型", entry)
+        fm.Button1.PerformClick()
+        fm.Close()
+        For Each kind In {New Object() {cuts, True}, New Object() {creases, False}}
+            Dim drawn = Lines(kind(1))
+            For Each line In CStr(kind(0)).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+                Assert.True(Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
+            Next
+        Next
     End Sub
 End Class
