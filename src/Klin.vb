@@ -1554,32 +1554,45 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
         SeltaRia1.Kline_X(4) = LineX(6) : SeltaRia1.Kline_Y(4) = LineY(6)
     End Sub
     ''' <summary>
-    ''' The upper half-lid of the one-piece handle box: a panel SW / 2 wide rising SH from (X, Y)
-    ''' (to the right for LR 0, to the left otherwise; downward for UD 0), topped by the handle
-    ''' SH / 2 high with a hand hole; its base crease goes to Kline 1 and 2.
+    ''' The handle wall of the one-piece handle box II, standing on the half-lid's fold at (X, Y): SL
+    ''' wide to the right, SW / 2 high (upward for UD 1, downward for 0). Its hand hole, 10 wide but
+    ''' at most two thirds of SL and half the wall high, is cut on three sides with its base on the
+    ''' fold, where the caller's crease leaves its gap: that piece stays with the lid as the wall
+    ''' stands up. The fold left of the hole goes to Kline 1 and 2.
     ''' </summary>
     Public Sub 一體成型手提盒上蓋型2(ByVal X As Single, ByVal Y As Single, ByVal A_Size As Single, ByVal LR As Integer, ByVal UD As Integer)
-        Dim E_X As Single
-        handBoxupr(X, Y, UD, SeltaRia1.SW / 2, LR, E_X)
+        Dim LineX(10), LineY(10) As Single
+        Dim D As Single = If(UD = 0, -1, 1), H As Single = SeltaRia1.SW / 2
+        Dim W As Single = Math.Min(10, SeltaRia1.SL * 2 / 3)
+        LineX(0) = X : LineY(0) = Y
+        LineX(1) = X : LineY(1) = Y + H * D
+        LineX(2) = X + SeltaRia1.SL : LineY(2) = LineY(1)
+        LineX(3) = LineX(2) : LineY(3) = Y
+        LineX(5) = X + (SeltaRia1.SL - W) / 2 : LineY(5) = Y
+        LineX(6) = LineX(5) : LineY(6) = Y + H / 2 * D
+        LineX(7) = LineX(5) + W : LineY(7) = LineY(6)
+        LineX(8) = LineX(7) : LineY(8) = Y
+        LineGO1(LineX, LineY, 0, 3, 0)
+        LineGO1(LineX, LineY, 5, 8, 0)
+        SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
+        SeltaRia1.Kline_X(2) = LineX(5) : SeltaRia1.Kline_Y(2) = Y
     End Sub
     ''' <summary>
-    ''' The half-lid of 一體成型手提盒上蓋型2 lens wide; E_X is given its far x.
+    ''' The handle wall of the one-piece handle box, standing on the half-lid's fold at (X, Y): SL
+    ''' wide to the right, lens high (upward for UD 1, downward for 0), with a hand hole E_X wide and
+    ''' half the wall high in its middle. The fold goes to Kline 1 and 2; E_X is left as it is.
     ''' </summary>
     Public Function handBoxupr(ByVal X As Single, ByVal Y As Single, ByVal UD As Integer, ByVal lens As Single, ByVal LR As Integer, ByRef E_X As Single) As Object
         Dim LineX(10), LineY(10) As Single
-        Dim DX As Single = If(LR = 0, 1, -1)
-        Dim DY As Single = If(UD = 0, -1, 1)
-        Dim HandleH As Single = SeltaRia1.SH / 2
+        Dim D As Single = If(UD = 0, -1, 1)
         LineX(1) = X : LineY(1) = Y
-        LineX(2) = X : LineY(2) = Y + (SeltaRia1.SH + HandleH) * DY
-        LineX(3) = X + lens * DX : LineY(3) = LineY(2)
+        LineX(2) = X : LineY(2) = Y + lens * D
+        LineX(3) = X + SeltaRia1.SL : LineY(3) = LineY(2)
         LineX(4) = LineX(3) : LineY(4) = Y
         LineGO1(LineX, LineY, 1, 4, 0)
-        ' The hand hole: a third of the handle high, from a quarter of the width to the fold.
-        插孔(Math.Min(X + lens * DX / 4, LineX(3)), Y + (SeltaRia1.SH + HandleH / 3) * DY - If(DY < 0, HandleH / 3, 0), lens * 3 / 4, HandleH / 3, 0)
+        插孔(X + (SeltaRia1.SL - E_X) / 2, Y + lens * If(D > 0, 1, 3) / 4 * D, E_X, lens / 2, 0)
         SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
         SeltaRia1.Kline_X(2) = LineX(4) : SeltaRia1.Kline_Y(2) = Y
-        E_X = LineX(3)
         Return crv
     End Function
     ''' <summary>

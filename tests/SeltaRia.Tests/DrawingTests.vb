@@ -86,7 +86,7 @@ Public Class DrawingTests
         Return DieLine()
     End Function
 
-    ''' <summary>Each entry draws its die-line, and one size entered 10 mm larger grows it by as many panels as carry that size.</summary>
+    ''' <summary>Each entry draws its die-line, its cut outline closed, and one size entered 10 mm larger grows it by as many panels as carry that size.</summary>
     <Theory>
     <InlineData("盒型", "袖套", "txtSL", 2, 0)>
     <InlineData("盒型", "雙蓋盒1", "Txt_HdSize", 0, 1)>
@@ -173,9 +173,11 @@ Public Class DrawingTests
         Assert.Equal(entry, fm.Text)
         Dim before = DrawDieLine(fm)
         Assert.True(before.SizeWidth > 0 And before.SizeHeight > 0)
+        Assert.Empty(DieLineTests.OpenEnds())
         Dim size = fm.Controls.Find(box, True).Single()
         size.Text = (Val(size.Text) + 10).ToString()
         Dim after = DrawDieLine(fm)
+        Assert.Empty(DieLineTests.OpenEnds())
         fm.Close()
         Assert.Equal(growsX, after.SizeWidth - before.SizeWidth, 3)
         Assert.Equal(growsY, after.SizeHeight - before.SizeHeight, 3)
