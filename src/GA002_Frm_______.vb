@@ -435,9 +435,9 @@ Public Class GA002_Frm_左右支架型二
 
         '主圖
         Heig_Size = (Sh2 + SL) * 4 + SH + SH + 2
-        ' This puts the outline's first point at y = SL + SH − 1. The tabs run from y = 1 up to SH
-        ' − 2·Paper_Depth + 1.
-        MoveY = -(SL) - SH * 2 + 1  '主圖y位置
+        ' This puts the outline's first point at y = SH + 1, just above the tabs, which run from y
+        ' = 1 up to SH − 2·Paper_Depth + 1.
+        MoveY = -1 - SH * 2  '主圖y位置
 
         DRAW.Unit = 4
         Dim doc = DRAW.CreateDocument

@@ -1477,8 +1477,9 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
     ''' <summary>
     ''' The tuck lid of 標準上蓋 drawn upright: from (x, y) a side H high, the insert InsertSize deep
     ''' and w wide with its far corners rounded, back down at x + w; UD 0 builds upward, any other
-    ''' value downward and to the left. The hinge crease (or, with a tongue slot Tw wide, the two
-    ''' creases beside the slot) goes to KX and KY, 1 and 2 (and 3 and 4). crv is returned.
+    ''' value downward and to the left. The insert's crease between the ticks' ends (or, with a
+    ''' tongue slot Tw wide, the two creases beside the slot) goes to KX and KY, 1 and 2 (and 3 and
+    ''' 4); the hinge at y is the caller's. crv is returned.
     ''' </summary>
     Public Function UP_lid1(ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal H As Single, ByVal InsertSize As Single, ByVal Tw As Single, ByVal UD As Short, ByVal KX() As Single, ByVal KY() As Single) As Object
         Dim LineX(20), LineY(20) As Single
@@ -1507,8 +1508,8 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
         LineGO1(LineX, LineY, 11, 13, 0)
         LineGO1(LineX, LineY, 14, 16, 0)
         If Tw = 0 Then
-            KX(1) = LineX(12) : KY(1) = LineY(2) - 0.1 * D
-            KX(2) = LineX(15) : KY(2) = KY(1)
+            KX(1) = LineX(13) : KY(1) = LineY(13)
+            KX(2) = LineX(16) : KY(2) = LineY(16)
         Else
             ToungLineHolu1(x, LineY(2), w, Tw, If(D > 0, "up", "down"))
             KX(1) = LineX(13) : KY(1) = LineY(13)

@@ -68,10 +68,10 @@ Public Class DieLineTests
         Return ends
     End Function
 
-    ''' <summary>How far the cut lines reach past the page's edges, in cm: 0 within it.</summary>
+    ''' <summary>How far the cut and crease lines reach past the page's edges, in cm: 0 within it.</summary>
     Friend Shared Function PastThePage() As Double
-        Dim page = DRAW.ActiveDocument.MasterPage
-        Dim xs = Lines(True).SelectMany(Function(l) New Double() {l(0), l(2)}), ys = Lines(True).SelectMany(Function(l) New Double() {l(1), l(3)})
+        Dim page = DRAW.ActiveDocument.MasterPage, drawn = Lines(True).Concat(Lines(False))
+        Dim xs = drawn.SelectMany(Function(l) New Double() {l(0), l(2)}), ys = drawn.SelectMany(Function(l) New Double() {l(1), l(3)})
         Return Math.Round(New Double() {0, -xs.Min(), xs.Max() - page.SizeWidth, -ys.Min(), ys.Max() - page.SizeHeight}.Max(), 2)
     End Function
 

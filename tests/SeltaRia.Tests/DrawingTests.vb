@@ -86,7 +86,7 @@ Public Class DrawingTests
         Return DieLine()
     End Function
 
-    ''' <summary>Each entry draws its die-line, its cut outline closed, and one size entered 10 mm larger grows it by as many panels as carry that size.</summary>
+    ''' <summary>Each entry draws its die-line, its cut outline closed and its defaults within the page, and one size entered 10 mm larger grows it by as many panels as carry that size.</summary>
     <Theory>
     <InlineData("盒型", "袖套", "txtSL", 2, 0)>
     <InlineData("盒型", "雙蓋盒1", "Txt_HdSize", 0, 1)>
@@ -127,7 +127,7 @@ Public Class DrawingTests
     <InlineData("盒型", "天地蓋盒摺邊型", "TextBox1", 0, 1)>
     <InlineData("盒型", "開窗蓋盒", "TextBoxL", 0, 1)>
     <InlineData("盒型", "開窗蓋盒上蓋對摺", "TextBoxL", 0, 1)>
-    <InlineData("盒型", "立體摺邊盒", "TextBox1", 1, 0)>
+    <InlineData("盒型", "立體摺邊盒", "TextBox1", 2, 0)>
     <InlineData("盒型", "裝瓶盒", "TextBox1", 0, 1)>
     <InlineData("盒型", "三角盒", "txtSW", 3, 1.299)>
     <InlineData("盒型", "心形鎖盒插底型", "txtSL", 0, 1)>
@@ -153,7 +153,7 @@ Public Class DrawingTests
     <InlineData("盒型", "三角盒開放式", "txtSW", 3, 0.866)>
     <InlineData("盒型", "多邊酒盒", "txtSW", 6, 2)>
     <InlineData("盒型", "立方盒", "txtSW", 3, 5.5)>
-    <InlineData("盒型", "錐形盒", "txtSW", 3.116, 2)>
+    <InlineData("盒型", "錐形盒", "txtSW", 1.035, 2)>
     <InlineData("緩衝包材", "左右支架型一", "TextBox1", 1, 0)>
     <InlineData("緩衝包材", "左右支架型三", "TextBox5", 0, 2)>
     <InlineData("緩衝包材", "左右支架型二", "TextBox5", 1.6, 0)>
@@ -174,6 +174,7 @@ Public Class DrawingTests
         Dim before = DrawDieLine(fm)
         Assert.True(before.SizeWidth > 0 And before.SizeHeight > 0)
         Assert.Empty(DieLineTests.OpenEnds())
+        Assert.Equal(0, DieLineTests.PastThePage())
         Dim size = fm.Controls.Find(box, True).Single()
         size.Text = (Val(size.Text) + 10).ToString()
         Dim after = DrawDieLine(fm)
