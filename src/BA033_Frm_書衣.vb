@@ -5,6 +5,7 @@
 Public Class BA033_Frm_書衣
 
     Private Sub BA033_Frm_書衣_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GroupBoxPaperDep.Visible = False
         版本限制(Me)
     End Sub
 

@@ -7,6 +7,7 @@ Public Class BA036_Frm_中式信封
     Dim AX(20), AY(20), KX(10), KY(10) As Single
 
     Private Sub BA036_Frm_中式信封_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GroupBoxPaperDep.Visible = False
         版本限制(Me)
     End Sub
 

@@ -7,6 +7,7 @@ Public Class GA005_Frm_手提袋
     Dim AX(20), AY(20), KX(10), KY(10) As Single
 
     Private Sub GA005_Frm_手提袋_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GroupBoxPaperDep.Visible = False
         版本限制(Me)
     End Sub
 
@@ -22,18 +23,19 @@ Public Class GA005_Frm_手提袋
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Top + Bottom + 2)
         Dim P() As Single = 四面位置(InsertSize)
         Dim Y0 As Single = 1 + Bottom, YT As Single = Y0 + SH + Top
+        ' Top, far end and bottom; the glue flap joins at the near end.
         AX(0) = P(0) : AY(0) = YT
         AX(1) = P(4) : AY(1) = YT
         AX(2) = P(4) : AY(2) = 1
         AX(3) = P(0) : AY(3) = 1
-        AX(4) = P(0) : AY(4) = YT
-        LineGO1(AX, AY, 0, 4, 0)
+        LineGO1(AX, AY, 0, 3, 0)
         PastSide(P(0), YT, SH + Top + Bottom, InsertSize, "L")
         ' The bottom flaps are cut apart up to the bottom crease.
         直線(1, Y0, P(1), P(2), P(3))
         刀版完成(0)
         新刀線()
-        直線(Y0, YT, P(0), P(1), P(2), P(3))
+        直線(1, YT, P(0))
+        直線(Y0, YT, P(1), P(2), P(3))
         KX(1) = P(0) : KY(1) = Y0 : KX(2) = P(4) : KY(2) = Y0
         KX(3) = P(0) : KY(3) = Y0 + SH : KX(4) = P(4) : KY(4) = Y0 + SH
         LineGO1(KX, KY, 1, 2, 1)

@@ -325,7 +325,7 @@ Partial Module mainModule
             Case 2, 3
                 fm.Chk_Buld_A.Visible = False : fm.Chk_Buld_A.Checked = False
                 fm.Chk_Dimension_A.Visible = False : fm.Chk_Dimension_A.Checked = False
-                If SeltaRia1.SoftFunction = 2 Then fm.Chk_GuideLine_A.Visible = False : fm.Chk_GuideLine_A.Checked = False
+                If SeltaRia1.SoftFunction = 2 Then fm.Chk_CutLine_A.Visible = False : fm.Chk_CutLine_A.Checked = False
         End Select
     End Sub
     ''' <summary>

@@ -109,18 +109,21 @@ Public Class DieLineTests
     End Function
 
     ''' <summary>
-    ''' Tongues, slots and hinges where the points of each form put them, at its default sizes (cut and
-    ''' crease lines as x1,y1,x2,y2;…): 開窗蓋盒's slot runs across its tongue's height, 開窗蓋盒上蓋對摺's tongue
-    ''' stands on the lid side of its fold, 上掀式黏貼盒's slots lie in their lids' edges between creases,
-    ''' 吊掛盒橫式開口's lids fold on their hinges.
+    ''' Parts where the points of each form put them, at its default sizes (cut and crease lines as
+    ''' x1,y1,x2,y2;…): 開窗蓋盒's slot runs across its tongue's height, 開窗蓋盒上蓋對摺's tongue stands on
+    ''' the lid side of its fold, 上掀式黏貼盒's slots lie in their lids' edges between creases,
+    ''' 吊掛盒橫式開口's lids fold on their hinges, 手提袋's glue flap folds along the bag's whole height,
+    ''' 封面's wrap folds over the boards and its corners are cut off across theirs.
     ''' </summary>
     <Theory>
-    <InlineData("開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
-    <InlineData("開窗蓋盒上蓋對摺", "7.95,10,7.95,13;32.7,9.9,32.7,13.1", "8.9,6.5,8.9,16.5")>
-    <InlineData("上掀式黏貼盒", "15,3,17,3;15,19,17,19", "13,3,15,3;17,3,19,3;13,19,15,19;17,19,19,19")>
-    <InlineData("吊掛盒橫式開口", "", "12.5,18.5,15.5,18.5;25.5,12.5,28.5,12.5")>
-    Public Sub TonguesSlotsAndHingesStandWhereTheirPointsPutThem(entry As String, cuts As String, creases As String)
-        Dim fm As frmBase = DrawingTests.Open("盒型", entry)
+    <InlineData("盒型", "開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
+    <InlineData("盒型", "開窗蓋盒上蓋對摺", "7.95,10,7.95,13;32.7,9.9,32.7,13.1", "8.9,6.5,8.9,16.5")>
+    <InlineData("盒型", "上掀式黏貼盒", "15,3,17,3;15,19,17,19", "13,3,15,3;17,3,19,3;13,19,15,19;17,19,19,19")>
+    <InlineData("盒型", "吊掛盒橫式開口", "", "12.5,18.5,15.5,18.5;25.5,12.5,28.5,12.5")>
+    <InlineData("手提袋", "手提袋", "", "3,1,3,41.8")>
+    <InlineData("書本", "封面", "1,22.42,3.58,25;32.52,1,35.1,3.58", "2.5,2.5,2.5,23.5;33.6,2.5,33.6,23.5;2.5,2.5,33.6,2.5;2.5,23.5,33.6,23.5")>
+    Public Sub PartsStandWhereTheirPointsPutThem(tab As String, entry As String, cuts As String, creases As String)
+        Dim fm As frmBase = DrawingTests.Open(tab, entry)
         fm.Button1.PerformClick()
         fm.Close()
         For Each kind In {New Object() {cuts, True}, New Object() {creases, False}}
@@ -129,5 +132,33 @@ Public Class DieLineTests
                 Assert.True(Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
             Next
         Next
+    End Sub
+
+    ''' <summary>卷宗夾標準型 draws the folder of 卷宗夾摺邊型 without its folded edges.</summary>
+    <Fact>
+    Public Sub StandardFolderIsTheFoldedOneWithoutItsFoldedEdges()
+        Dim folded As HA002_Frm_卷宗夾摺邊型 = DrawingTests.Open("卷宗夾", "卷宗夾摺邊型")
+        folded.CheckBox8.Checked = False
+        folded.Button1.PerformClick()
+        folded.Close()
+        Dim without = DrawingTests.Points(DrawingTests.DieLine())
+        Dim standard As frmBase = DrawingTests.Open("卷宗夾", "卷宗夾標準型")
+        standard.Button1.PerformClick()
+        standard.Close()
+        Assert.Equal(without, DrawingTests.Points(DrawingTests.DieLine()))
+    End Sub
+
+    ''' <summary>The flat forms, which draw no board, do not offer its depth.</summary>
+    <Theory>
+    <InlineData("手提袋", "手提袋")>
+    <InlineData("卷宗夾", "卷宗夾標準型")>
+    <InlineData("書本", "封面")>
+    <InlineData("書本", "書衣")>
+    <InlineData("信封", "中式信封")>
+    Public Sub FlatFormsOfferNoBoardDepth(tab As String, entry As String)
+        Dim fm As frmBase = DrawingTests.Open(tab, entry)
+        Dim shown = fm.GroupBoxPaperDep.Visible
+        fm.Close()
+        Assert.False(shown)
     End Sub
 End Class

@@ -159,7 +159,7 @@ Public Class DrawingTests
     <InlineData("緩衝包材", "左右支架型二", "TextBox5", 1.6, 0)>
     <InlineData("緩衝包材", "盒內襯底", "TextBox2", 0, 1)>
     <InlineData("手提袋", "手提袋", "txtSL", 2, 0)>
-    <InlineData("卷宗夾", "卷宗夾標準型", "txtSW", 2, 0)>
+    <InlineData("卷宗夾", "卷宗夾標準型", "TextBox1", 2, 0)>
     <InlineData("卷宗夾", "卷宗夾摺邊型", "TextBox1", 2, 0)>
     <InlineData("書本", "封面", "txtSW", 2, 0)>
     <InlineData("書本", "書衣", "txtSW", 2, 0)>

@@ -125,10 +125,14 @@ Public Class OptionTests
         Assert.NotEqual(DrawingTests.Points(thin), DrawingTests.Points(thick))
     End Sub
 
-    ''' <summary>A lower edition hides the options it lacks and draws none of them: 3 has no bleed and dimensions, 2 no cut marks either.</summary>
+    ''' <summary>A lower edition hides the options it lacks and draws none of them: 3 has no bleed and dimensions, 2 no cut marks either; the added forms hide the same through 版本限制.</summary>
     <Fact>
     Public Sub LowerEditionsLeaveOutTheOptionsTheyLack()
         For Each edition In {3, 2}
+            Dim added As frmBase = DrawingTests.Open("盒型", "袖套", edition)
+            Dim shown = {added.Chk_Buld_A.Visible, added.Chk_Dimension_A.Visible, added.Chk_CutLine_A.Visible, added.Chk_GuideLine_A.Visible}
+            added.Close()
+            Assert.Equal({False, False, edition = 3, True}, shown)
             Dim fm As BA001_Frm_雙蓋盒 = DrawingTests.Open("盒型", "雙蓋盒1", edition)
             Assert.False(fm.Chk_Buld_A.Visible Or fm.Chk_Dimension_A.Visible)
             Assert.Equal(edition = 3, fm.Chk_CutLine_A.Visible)
