@@ -17,9 +17,11 @@ Public Class BA000_Frm_金字塔三角盒
     Public Overrides Sub Go開始繪製()
         If OpenDRAW() = False Then Exit Sub
         SW = Val(txtSW.Text) / 10 : SH = Val(txtSH.Text) / 10
+        紙厚(Me)
         ' A face's height is the slant from the apex to the middle of a base edge, which lies the
-        ' base's inradius away from the centre.
-        Dim Face As Single = Math.Sqrt(SH ^ 2 + (SW / (2 * Math.Sqrt(3))) ^ 2)
+        ' base's inradius away from the centre; the faces reach the board's depth further to close
+        ' over it.
+        Dim Face As Single = Math.Sqrt(SH ^ 2 + (SW / (2 * Math.Sqrt(3))) ^ 2) + SeltaRia1.A_Size
         Dim TriH As Single = SW * Math.Sqrt(3) / 2, InsertSize As Single = 取得糊邊尺寸(SW)
         Dim Size As Single = (TriH / 3 + Face) * 2 + InsertSize + 2
         刀版開始(Size, Size)
@@ -37,22 +39,20 @@ Public Class BA000_Frm_金字塔三角盒
             AX(i * 2 + 2) = MX + (MX - CXs) / L * Face : AY(i * 2 + 2) = MY + (MY - CYs) / L * Face
         Next
         AX(7) = AX(1) : AY(7) = AY(1)
-        LineGO1(AX, AY, 1, 7, 0)
-        ' The glue flap runs along the second face's far edge, from its tip back to corner 5.
-        Dim GX(4), GY(4) As Single
-        GX(1) = AX(4) : GY(1) = AY(4) : GX(4) = AX(5) : GY(4) = AY(5)
-        Dim UX As Single = (AX(5) - AX(4)) / Face, UY As Single = (AY(5) - AY(4)) / Face
-        GX(2) = AX(4) + UX * InsertSize + UY * InsertSize : GY(2) = AY(4) + UY * InsertSize - UX * InsertSize
-        GX(3) = AX(5) - UX * InsertSize + UY * InsertSize : GY(3) = AY(5) - UY * InsertSize - UX * InsertSize
-        LineGO1(GX, GY, 1, 4, 0)
+        ' The glue flap joins the second face's far edge, from its tip back to corner 5, on a crease.
+        LineGO1(AX, AY, 1, 4, 0)
+        斜糊邊(AX(4), AY(4), AX(5), AY(5), InsertSize)
+        LineGO1(AX, AY, 5, 7, 0)
         刀版完成(0)
+        Dim Cut() As Single = 範圍(sX)
         新刀線()
         For i As Short = 0 To 2
             KX(1) = AX(i * 2 + 1) : KY(1) = AY(i * 2 + 1) : KX(2) = AX(((i + 1) Mod 3) * 2 + 1) : KY(2) = AY(((i + 1) Mod 3) * 2 + 1)
             LineGO1(KX, KY, 1, 2, 1)
         Next
+        LineGO1(AX, AY, 4, 5, 1)
         刀版完成(1)
-        刀版選項(Me, 1, 1, Size - 1, Size - 1, CXs)
+        刀版選項(Me, Cut(0), Cut(1), Cut(2), Cut(3), CXs)
         Me.WindowState = FormWindowState.Minimized
     End Sub
 End Class

@@ -17,6 +17,7 @@ Public Class BA031_Frm_屋頂盒
     Public Overrides Sub Go開始繪製()
         If OpenDRAW() = False Then Exit Sub
         SL = Val(txtSL.Text) / 10 : SW = Val(txtSW.Text) / 10 : SH = Val(txtSH.Text) / 10
+        紙厚(Me)
         Dim Roof As Single = Val(txtRoof.Text) / 10, InsertSize As Single = 取得糊邊尺寸(SW)
         Dim Slope As Single = Math.Sqrt(Roof ^ 2 + (SW / 2) ^ 2)
         刀版開始((SL + SW) * 2 + InsertSize + 2, SH + Slope + Roof / 2 + SW * 1.5 + 2)
@@ -40,6 +41,7 @@ Public Class BA031_Frm_屋頂盒
         PastSide(P(0), YT, SH, InsertSize, "L")
         InsertdowA(P(0), Y0, 0, SL, SW, SH, SeltaRia1.B_Size, 0)
         刀版完成(0)
+        Dim Cut() As Single = 範圍(sX)
         新刀線()
         直線(Y0, YT, P(0), P(1), P(2), P(3))
         KX(1) = P(0) : KY(1) = Y0 : KX(2) = P(4) : KY(2) = Y0
@@ -49,7 +51,7 @@ Public Class BA031_Frm_屋頂盒
         LineGO1(KX, KY, 3, 4, 1)
         LineGO1(KX, KY, 5, 6, 1)
         刀版完成(1)
-        刀版選項(Me, P(0) - InsertSize, 1, P(4), AY(6), P)
+        刀版選項(Me, Cut(0), Cut(1), Cut(2), Cut(3), P)
         Me.WindowState = FormWindowState.Minimized
     End Sub
 End Class

@@ -1533,8 +1533,8 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
     End Sub
     ''' <summary>
     ''' The hanger above a box panel W wide at (X, Y): a wall H high, then the hang panel H high and
-    ''' B_Size narrower on each side with a butterfly hole in its middle. The creases at its base
-    ''' and at the fold go to Kline 1 and 2, 3 and 4.
+    ''' B_Size narrower on each side, which folds down onto the wall; the butterfly hole is cut in
+    ''' the middle of both. The creases at its base and at the fold go to Kline 1 and 2, 3 and 4.
     ''' </summary>
     Public Sub HangPart(ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal B_Size As Single)
         Dim LineX(10), LineY(10) As Single
@@ -1547,8 +1547,10 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
         LineX(7) = X + W : LineY(7) = LineY(2)
         LineX(8) = X + W : LineY(8) = Y
         LineGO1(LineX, LineY, 1, 8, 0)
-        Butterfly(X + W / 2, Y + H * 1.5 + H / 10, W / 3, H / 4, 0)
-        Butterfly(X + W / 2, Y + H * 1.5 - H / 10, W / 3, H / 4, 1)
+        For Each Middle As Single In {H / 2, H * 1.5}
+            Butterfly(X + W / 2, Y + Middle + H / 10, W / 3, H / 4, 0)
+            Butterfly(X + W / 2, Y + Middle - H / 10, W / 3, H / 4, 1)
+        Next
         SeltaRia1.Kline_X(1) = X : SeltaRia1.Kline_Y(1) = Y
         SeltaRia1.Kline_X(2) = X + W : SeltaRia1.Kline_Y(2) = Y
         SeltaRia1.Kline_X(3) = LineX(3) : SeltaRia1.Kline_Y(3) = LineY(3)

@@ -269,6 +269,38 @@ Partial Module mainModule
         Dim LineX() As Single = {X1, X1, X2, X2, X1}, LineY() As Single = {Y1, Y2, Y2, Y1, Y1}
         LineGO1(LineX, LineY, 0, 4, 0)
     End Sub
+    ''' <summary>
+    ''' The board depth that fm's buttons choose, read as the other forms read it: A_Size the depth,
+    ''' B_Size the slits' allowance, 1 mm for the thinnest board.
+    ''' </summary>
+    Public Sub 紙厚(ByVal fm As frmBase)
+        If fm.RadioButtonA1A.Checked Then
+            SeltaRia1.A_Size = 0 : SeltaRia1.B_Size = 0.1
+        ElseIf fm.RadioButtonA2A.Checked Then
+            SeltaRia1.A_Size = 0.15 : SeltaRia1.B_Size = 0.15
+        ElseIf fm.RadioButtonA3A.Checked Then
+            SeltaRia1.A_Size = 0.2 : SeltaRia1.B_Size = 0.2
+        ElseIf fm.RadioButtonA4A.Checked Then
+            SeltaRia1.A_Size = Val(fm.Tex_PaperDepthA.Text) / 10 : SeltaRia1.B_Size = SeltaRia1.A_Size
+        End If
+    End Sub
+    ''' <summary>
+    ''' The extents of a drawn shape, such as the cut outline after 刀版完成(0): left, bottom, right, top.
+    ''' </summary>
+    Public Function 範圍(ByVal Shape As Object) As Single()
+        Return {Shape.LeftX, Shape.TopY - Shape.SizeHeight, Shape.LeftX + Shape.SizeWidth, Shape.TopY}
+    End Function
+    ''' <summary>
+    ''' A glue flap W wide on the right-hand side of the edge from (X1, Y1) to (X2, Y2), its ends cut
+    ''' in at 45 degrees, appended to crv.
+    ''' </summary>
+    Public Sub 斜糊邊(ByVal X1 As Single, ByVal Y1 As Single, ByVal X2 As Single, ByVal Y2 As Single, ByVal W As Single)
+        Dim L As Single = Math.Sqrt((X2 - X1) ^ 2 + (Y2 - Y1) ^ 2)
+        Dim UX As Single = (X2 - X1) / L, UY As Single = (Y2 - Y1) / L
+        Dim GX() As Single = {X1, X1 + (UX + UY) * W, X2 + (UY - UX) * W, X2}
+        Dim GY() As Single = {Y1, Y1 + (UY - UX) * W, Y2 - (UY + UX) * W, Y2}
+        LineGO1(GX, GY, 0, 3, 0)
+    End Sub
     Public Sub 新刀線()
         crv = DRAW.ActiveDocument.CreateCurve
         sX = DRAW.ActiveLayer.CreateLineSegment(0, 0, 0, 0)

@@ -112,14 +112,21 @@ Public Class DieLineTests
     ''' Parts where the points of each form put them, at its default sizes (cut and crease lines as
     ''' x1,y1,x2,y2;…): 開窗蓋盒's slot runs across its tongue's height, 開窗蓋盒上蓋對摺's tongue stands on
     ''' the lid side of its fold, 上掀式黏貼盒's slots lie in their lids' edges between creases,
-    ''' 吊掛盒橫式開口's lids fold on their hinges, 手提袋's glue flap folds along the bag's whole height,
-    ''' 封面's wrap folds over the boards and its corners are cut off across theirs.
+    ''' 吊掛盒橫式開口's lids fold on their hinges beside dust flaps and its hang hole goes through both
+    ''' halves of the hanger, 斜蓋盒's lid folds on the back, 斜蓋盒糊底型 has the glued bottom of the other
+    ''' 糊底 boxes, the glue flaps of 三角盒金字塔型 and of 三角盒開放式's bottom fold on their hinges,
+    ''' 手提袋's glue flap folds along the bag's whole height, 封面's wrap folds over the boards and
+    ''' its corners are cut off across theirs.
     ''' </summary>
     <Theory>
     <InlineData("盒型", "開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
     <InlineData("盒型", "開窗蓋盒上蓋對摺", "7.95,10,7.95,13;32.7,9.9,32.7,13.1", "8.9,6.5,8.9,16.5")>
     <InlineData("盒型", "上掀式黏貼盒", "15,3,17,3;15,19,17,19", "13,3,15,3;17,3,19,3;13,19,15,19;17,19,19,19")>
-    <InlineData("盒型", "吊掛盒橫式開口", "", "12.5,18.5,15.5,18.5;25.5,12.5,28.5,12.5")>
+    <InlineData("盒型", "吊掛盒橫式開口", "18.833,20.3,22.167,20.3;18.833,23.3,22.167,23.3", "12.5,18.5,15.5,18.5;25.5,12.5,28.5,12.5;2.6,18.5,12.5,18.5;15.6,12.5,25.5,12.5;2.5,12.5,12.4,12.5")>
+    <InlineData("盒型", "斜蓋盒插底型", "", "12.5,17,18.5,17")>
+    <InlineData("盒型", "斜蓋盒糊底型", "", "6.5,5,8.5,7;16.5,5,18.5,7")>
+    <InlineData("盒型", "三角盒金字塔型", "", "14.573,2,18.573,12.263")>
+    <InlineData("盒型", "三角盒開放式", "", "14.7,7.896,11.7,2.7;11.7,2.7,8.7,7.896")>
     <InlineData("手提袋", "手提袋", "", "3,1,3,41.8")>
     <InlineData("書本", "封面", "1,22.42,3.58,25;32.52,1,35.1,3.58", "2.5,2.5,2.5,23.5;33.6,2.5,33.6,23.5;2.5,2.5,33.6,2.5;2.5,23.5,33.6,23.5")>
     Public Sub PartsStandWhereTheirPointsPutThem(tab As String, entry As String, cuts As String, creases As String)

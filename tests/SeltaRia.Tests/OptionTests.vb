@@ -107,6 +107,11 @@ Public Class OptionTests
     <InlineData("盒型", "畚箕盒I")>
     <InlineData("盒型", "畚箕盒II")>
     <InlineData("盒型", "多邊酒盒")>
+    <InlineData("盒型", "斜蓋盒插底型")>
+    <InlineData("盒型", "吊掛盒橫式開口")>
+    <InlineData("盒型", "三角盒金字塔型")>
+    <InlineData("盒型", "屋頂盒")>
+    <InlineData("盒型", "三角盒開放式")>
     <InlineData("緩衝包材", "左右支架型一")>
     <InlineData("緩衝包材", "左右支架型二")>
     <InlineData("緩衝包材", "左右支架型三")>
@@ -123,6 +128,22 @@ Public Class OptionTests
         Dim thick = DrawingTests.DieLine()
         fm.Close()
         Assert.NotEqual(DrawingTests.Points(thin), DrawingTests.Points(thick))
+    End Sub
+
+    ''' <summary>The bleed lies 0.5 outside the die-line's own cut outline, wherever the form places it on the page.</summary>
+    <Theory>
+    <InlineData("盒型", "斜蓋盒糊底型")>
+    <InlineData("盒型", "三角盒金字塔型")>
+    <InlineData("盒型", "屋頂盒")>
+    Public Sub TheBleedFramesTheDieLine(tab As String, entry As String)
+        Dim fm As frmBase = DrawingTests.Open(tab, entry)
+        fm.Chk_Buld_A.Checked = True
+        fm.Button1.PerformClick()
+        fm.Close()
+        Dim cut = DieLineTests.Lines(True), bleed As New CorelDRAW.ShapeRange(DRAW.ActivePage.Layers("製稿圖層").Shapes)
+        Dim xs = cut.SelectMany(Function(l) New Double() {l(0), l(2)}), ys = cut.SelectMany(Function(l) New Double() {l(1), l(3)})
+        Dim frame = {xs.Min() - 0.5, ys.Max() + 0.5, xs.Max() - xs.Min() + 1, ys.Max() - ys.Min() + 1}
+        Assert.Equal(frame.Select(Function(v) Math.Round(v, 2)), {bleed.LeftX, bleed.TopY, bleed.SizeWidth, bleed.SizeHeight}.Select(Function(v) Math.Round(v, 2)))
     End Sub
 
     ''' <summary>A lower edition hides the options it lacks and draws none of them: 3 has no bleed and dimensions, 2 no cut marks either; the added forms hide the same through 版本限制.</summary>
