@@ -34,7 +34,7 @@ Partial Class AbortSeltariafrm
         Me.Button1.Location = New System.Drawing.Point(297, 178)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 25)
-        Me.Button1.Text = "OK"
+        Me.Button1.Text = "確定"
         Me.AcceptButton = Me.Button1
         Me.ClientSize = New System.Drawing.Size(384, 215)
         Me.Controls.Add(Me.TitlePictureBox)

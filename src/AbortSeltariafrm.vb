@@ -8,7 +8,7 @@ Public Class AbortSeltariafrm
         Me.Text = My.Resources.Resources.關於這個程式
         TitlePictureBox.Image = New System.ComponentModel.ComponentResourceManager(GetType(StarUp_frm)).GetObject("TitlePicture.Image")
         LabelTitle.Text = My.Application.Info.Title
-        LabelVersion.Text = String.Format("Version {0}" & vbCrLf & "{1}", My.Application.Info.Version, My.Application.Info.Copyright)
+        LabelVersion.Text = String.Format("版本 {0}" & vbCrLf & "{1}", My.Application.Info.Version, My.Application.Info.Copyright)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

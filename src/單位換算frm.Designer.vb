@@ -24,7 +24,7 @@ Partial Class 單位換算frm
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(120, 20)
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox1.Items.AddRange(New Object() {"mm", "cm", "inch", "point"})
+        Me.ComboBox1.Items.AddRange(New Object() {"mm", "cm", "吋", "點"})
         Me.ComboBox1.Location = New System.Drawing.Point(140, 12)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(80, 21)
@@ -33,14 +33,14 @@ Partial Class 單位換算frm
         Me.TextBox2.ReadOnly = True
         Me.TextBox2.Size = New System.Drawing.Size(120, 20)
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox2.Items.AddRange(New Object() {"mm", "cm", "inch", "point"})
+        Me.ComboBox2.Items.AddRange(New Object() {"mm", "cm", "吋", "點"})
         Me.ComboBox2.Location = New System.Drawing.Point(140, 44)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(80, 21)
         Me.Button2.Location = New System.Drawing.Point(145, 76)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 25)
-        Me.Button2.Text = "Close"
+        Me.Button2.Text = "返回"
         Me.ClientSize = New System.Drawing.Size(232, 113)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.ComboBox1)

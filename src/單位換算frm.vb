@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The unit converter of the 工具 tab: the length in TextBox1, in ComboBox1's unit, is shown in
-''' TextBox2 in ComboBox2's unit (mm, cm, inch, point).
+''' TextBox2 in ComboBox2's unit (mm, cm, 吋, 點).
 ''' </summary>
 Public Class 單位換算frm
     ''' <summary>Millimetres in one of each unit of the lists, in their order.</summary>

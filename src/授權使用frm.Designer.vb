@@ -29,21 +29,21 @@ Partial Class 授權使用frm
         Me.CheckBox2.Location = New System.Drawing.Point(12, 262)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(460, 20)
-        Me.CheckBox2.Text = "I have read the licence."
+        Me.CheckBox2.Text = "我已閱讀使用許可文件"
         Me.CheckBox1.Enabled = False
         Me.CheckBox1.Location = New System.Drawing.Point(12, 286)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Size = New System.Drawing.Size(460, 20)
-        Me.CheckBox1.Text = "I agree to the licence."
+        Me.CheckBox1.Text = "我同意使用許可文件"
         Me.Button1.Enabled = False
         Me.Button1.Location = New System.Drawing.Point(316, 316)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 25)
-        Me.Button1.Text = "OK"
+        Me.Button1.Text = "確定"
         Me.Button2.Location = New System.Drawing.Point(397, 316)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 25)
-        Me.Button2.Text = "Close"
+        Me.Button2.Text = "離開"
         Me.ClientSize = New System.Drawing.Size(484, 353)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.CheckBox2)

@@ -7,8 +7,8 @@ Public Class 授權使用frm
     Private Sub 授權使用frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = My.Resources.Resources.使用許可文件
         TextBox1.Text = "SeltaRia" & vbCrLf & vbCrLf & _
-            "This program is licensed, not sold. Use it only within the edition that your registration grants; " & _
-            "do not copy, lend or pass it on. It is provided as is, without warranty of any kind."
+            "本程式為授權使用，並非出售。請只在註冊所授權的版本內使用；" & _
+            "不得複製、出借或轉讓。本程式依現狀提供，不附任何保證。"
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged

@@ -22,18 +22,18 @@ Partial Class 註冊frm
         Me.Label1.Location = New System.Drawing.Point(12, 15)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(100, 20)
-        Me.Label1.Text = "Serial number"
+        Me.Label1.Text = "序號"
         Me.TextBox1.Location = New System.Drawing.Point(118, 12)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(254, 20)
         Me.Button1.Location = New System.Drawing.Point(216, 44)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 25)
-        Me.Button1.Text = "Register"
+        Me.Button1.Text = "註冊"
         Me.Button2.Location = New System.Drawing.Point(297, 44)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 25)
-        Me.Button2.Text = "Close"
+        Me.Button2.Text = "離開"
         Me.ClientSize = New System.Drawing.Size(384, 81)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox1)

@@ -241,6 +241,21 @@ Public Class DrawingTests
         Assert.Equal(6 + 1.6, marks.SizeHeight, 3)
     End Sub
 
+    ''' <summary>Each colour named in 水晶按鈕's list is the set the button gets.</summary>
+    <Fact>
+    Public Sub CrystalButtonTakesTheColourNamed()
+        Dim fm As OA005_Frm_水晶按鈕 = Open("其他", "水晶按鈕")
+        Dim outer As New List(Of Drawing.Color)
+        For Each named In {"綠色", "藍色", "紅色"}
+            fm.ComboBox1.SelectedItem = named
+            outer.Add(fm.PictureBox2.BackColor)
+        Next
+        fm.Close()
+        Assert.True(outer(0).G > outer(0).R And outer(0).G > outer(0).B)
+        Assert.True(outer(1).B > outer(1).R And outer(1).B > outer(1).G)
+        Assert.True(outer(2).R > outer(2).G And outer(2).R > outer(2).B)
+    End Sub
+
     <Fact>
     Public Sub CrystalButtonIsGroupedAtTheSizeEntered()
         Dim fm As OA005_Frm_水晶按鈕 = Open("其他", "水晶按鈕")

@@ -22,6 +22,8 @@ Public Class StartTests
     <Fact>
     Public Sub SheetCalculatorCountsThePiecesOfOneSheet()
         Dim fm As 開數模數換算機FRM = DrawingTests.Open("工具", "開數模數計算")
+        ' It opens on the sheet its boxes hold: 全紙, in 吋.
+        Assert.Equal({"全紙", "吋"}, {fm.Combo1.Text, fm.Combo2.Text})
         fm.Combo2.Text = "吋"
         fm.Combo1.Text = "全紙"
         fm.Text1_2.Text = "10"
