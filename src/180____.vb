@@ -142,10 +142,10 @@ Public Class BA015_Frm_吊掛盒
             Heig_Size = SH * 2 + 1 + SL + (SH / 4 * 3) + 2
         End If
 
-        ' Ax(1) = -Movey. Left gluing leaves InsertSize - 1 free on the left for the flap, and
+        ' Ax(1) = -Movey. Left gluing leaves InsertSize + 1 free on the left for the flap, and
         ' right gluing starts the outline at 1.
         If PastLeft_Check.Checked = True Then
-            Movey = InsertSize - 1
+            Movey = -InsertSize - 1
         Else
             Movey = -1
         End If
@@ -177,7 +177,7 @@ Public Class BA015_Frm_吊掛盒
         End If
         ' The other steps activate their own layers, so the artwork layer is made active again at
         ' the end.
-        If Chk_Buld_A.Checked Then
+        If Chk_Buld_A.Checked Or Chk_CutLine_A.Checked Or Chk_Dimension_A.Checked Then
             DRAW.ActivePage.Layers(My.Resources.製稿圖層).Activate()
         End If
         全螢幕預覽()
@@ -491,8 +491,8 @@ Public Class BA015_Frm_吊掛盒
                 DX(29) = Ax(40) + 0.5 : DY(29) = Ay(40) - 0.5
                 DX(30) = Ax(41) - 0.5 : DY(30) = Ay(41) - 0.5
                 DX(31) = Ax(31) - 0.5 : DY(31) = Ay(31) - 0.5
+                LineGOB(DX, DY, 27, 31, 10, 0, 0, 0)
             End If
-            LineGOB(DX, DY, 27, 31, 10, 0, 0, 0)
             DX(32) = Ax(18) : DY(32) = Ay(18)
             DX(33) = Ax(18) - 0.5 : DY(33) = Ay(18) + 0.5
             DX(34) = DX(33) : DY(34) = Ay(18) + SH * 2 + 0.5
