@@ -357,8 +357,8 @@ Partial Public Class BA016_Frm_天地蓋盒
             DX(18) = Ax(70) - 0.5
             DY(18) = Ay(70) - 0.5
 
-            DX(19) = Ax(70) - 0.5
-            DY(19) = Ay(70) - 0.5
+            DX(19) = Ax(70)
+            DY(19) = Ay(70)
 
 
             LineGOB(DX, DY, 13, 19, 10, 0, 10, 0)
