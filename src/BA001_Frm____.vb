@@ -44,6 +44,7 @@ Public Class BA001_Frm_雙蓋盒
 
         ' Drawing stops here if OpenDRAW returns False.
         If OpenDRAW() = False Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -485,7 +486,7 @@ Public Class BA001_Frm_雙蓋盒
             If EarRadioButton1.Checked = True Then
                 Call BoxEarNew1(Ax(38), Ay(38), Dsize, SH, A_Size, B_Size, 3, 1)
             Else
-                Call BoxEarNew2(Ax(38), Ay(38), Dsize, SH, A_Size, B_Size, 3, 0)
+                Call BoxEarNew2(Ax(38), Ay(38), Dsize, SH, A_Size, B_Size, 3, 1)
             End If
             KLineX(6) = Kline_X(1)
             KLINEY(6) = Kline_Y(1)
@@ -821,7 +822,7 @@ Public Class BA001_Frm_雙蓋盒
             DY(22) = Ay(31)
         Else
             DX(21) = Ax(24) + 0.5
-            DY(21) = Ay(24) - 1
+            DY(21) = Ay(24) - g1
             DX(22) = Ax(31)
             DY(22) = DY(21)
         End If
@@ -964,7 +965,7 @@ Public Class BA001_Frm_雙蓋盒
 
         Call DrawLineArta1(Ax(21), Ay(1), 3)
 
-        If PastRight_Check.Checked = True Then
+        If PastLeft_Check.Checked = True Then
             Call DrawLineArta1(Ax(1) - InsertSize, (Ay(1) + InsertSize), 3)               '不包斜邊
         Else
             Call DrawLineArta1(Ax(22), Ay(1) + SH + InsertSize, 3)               '包斜邊
@@ -986,7 +987,7 @@ Public Class BA001_Frm_雙蓋盒
             Call DrawLineArta1(Ax(27) + (InsertSize / 2), Ay(27), 2)    '糊邊的
         End If
 
-        If PastRight_Check.Checked = True Then
+        If PastLeft_Check.Checked = True Then
             Call DrawLineArta1(Ax(44) - InsertSize, Ay(44) - InsertSize, 0)              '不包
         Else
             Call DrawLineArta1(Ax(23), Ay(23) - InsertSize, 0)                     '包
