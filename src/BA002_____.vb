@@ -359,6 +359,8 @@ Public Class BA002_Frm_插底糊底
         Else
             ' With right glue the flap starts Yb lower, so its height is SH − Yb to end on the
             ' same bottom fold.
+            Bx(1) = Ax(20) + InsertSize
+            By(1) = Ay(20) - Yb
             PastSide(Ax(20), Ay(20) - Yb, SH - Yb, InsertSize, "R")
         End If
         '—'—'—'—'—'—'—'—'—'—'—'—'—'單底
@@ -469,11 +471,11 @@ Public Class BA002_Frm_插底糊底
                 sX = .CreateLineSegment(Ax(0), Ay(0), Ax(0), Ay(0))
             End With
 
-            DrawLineArta1(Ax(1), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(8), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(13), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(14), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(20), Ay(1) + SH + InsertSize, 3)
+            DrawLineArta1(Ax(1), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(8), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(13), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(14), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(20), Ay(1) + SL + InsertSize, 3)
 
             If PastLeftCheck.Checked Then
                 DrawLineArta1(Ax(21), Ay(1), 3)
@@ -607,7 +609,7 @@ Public Class BA002_Frm_插底糊底
             GuideLine(Ax(13), 1)
             GuideLine(Ax(14), 1)
             GuideLine(Ax(20), 1)
-            GuideLine(Ax(20) + 1, 1)
+            GuideLine(Ax(20) + 0.5, 1)
 
             GuideLine(Ay(4), 0)
             GuideLine(Ay(2) + 0.5, 0)
