@@ -322,6 +322,7 @@ Public Class BA004_Frm_上掀式襯底盒
             KX2 = BackY2
         End If
         KY2 = KX2 + SW
+        KX3 = -movey '左
         KY3 = -movey + SL '右
         Ax(17) = -movey + (Ply + 0.05)
         Ay(17) = KX2 - Ply
@@ -696,8 +697,8 @@ Public Class BA004_Frm_上掀式襯底盒
         End With
         '----------
         If Chk_Buld_A.Checked Then
-            ' Bleeding rewrites bx1, bx2, Ax(1) and by2 with bleed offsets. When it runs, the cut
-            ' marks below that read bx1 and bx2 use the shifted values.
+            ' Bleeding rewrites Ax(1) and by2 with bleed offsets. Its bx1 and bx2 are local, so the
+            ' cut marks below that read bx1 and bx2 keep the panel edges.
             Bleeding()
         End If
         導線()
@@ -796,6 +797,7 @@ Public Class BA004_Frm_上掀式襯底盒
     ''' die edges.
     ''' </summary>
     Public Sub Bleeding()
+        Dim bx1, bx2 As Single
         bx1 = 0 - movex - 0.5
         Ax(1) = 0 + Ply - movey - 1
         bx2 = bx1 + SH + 0.5
