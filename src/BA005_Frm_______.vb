@@ -244,7 +244,7 @@ Public Class BA005_Frm_上掀盒母子扣
             AHy(71) = AHy(70)
             AHx(72) = AHx(71) + Ply
             AHy(72) = AHy(71) - Ply
-            AHx(73) = AHx(72) + soux - Ply * 2
+            AHx(73) = AHx(72) + soux - Ply * 3
             AHy(73) = AHy(72)
             LineGO1(AHx, AHy, 71, 73, 0)
         End If
@@ -302,7 +302,7 @@ Public Class BA005_Frm_上掀盒母子扣
         AHx(37) = AHx(26) + SL : AHx(36) = AHx(37) - (SideSize / 2 + 0.1)
         AHx(25) = AHx(26) - SH : AHy(25) = AHy(26)
         AHx(24) = AHx(25) - SideSize : AHy(24) = AHy(25) - (Ply + 0.1)
-        AHx(23) = AHx(25) - SH - 0.25 : AHy(23) = AHy(24)
+        AHx(23) = AHx(24) - (SH - 0.25) : AHy(23) = AHy(24)
         AHy(22) = AHy(24)
         '--------------
         AHx(27) = AHx(14) : AHx(31) = AHx(27)
@@ -416,7 +416,7 @@ Public Class BA005_Frm_上掀盒母子扣
             crv = DRAW.ActiveDocument.CreateCurve
             sX = DRAW.ActiveLayer.CreateLineSegment(AHx(31), AHy(31), AHx(31), AHy(31))
             '------ 上面的
-            mainModule.DrawLineArt(AHy(31) - SH * 1.3, AHy(31), 1)
+            mainModule.DrawLineArt(AHx(31) - SH * 1.3, AHy(31), 1)
             '----------------------
             mainModule.DrawLineArt(AHx(25) - 1.5, AHy(25), 1)
             '----------------------
