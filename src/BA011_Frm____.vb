@@ -523,7 +523,7 @@ Public Class BA011_Frm_裝瓶盒
 		DrawLineArta1(Ax(13), Ay(1) + SW + SH / 4 * 2 + 0.5, 3)
 		DrawLineArta1(Ax(20), Ay(1) + SH + 0.5 + InsertSize, 3)
 		DrawLineArta1(Ax(21), Ay(1) + SH + 0.5 + InsertSize, 3)
-		If PastRight_Check.Checked = True Then
+		If PastLeft_Check.Checked = True Then
 			DrawLineArta1(Ax(1) - InsertSize, Ay(1) + InsertSize, 3)
 		End If
 		DrawLineArta1(Ax(24), Ay(11), 2)
@@ -533,7 +533,7 @@ Public Class BA011_Frm_裝瓶盒
 		DrawLineArta1(Ax(25), Ay(25), 2)
 		DrawLineArta1(Ax(25), Ay(27), 2)
 
-		If PastRight_Check.Checked = True Then
+		If PastLeft_Check.Checked = True Then
 			DrawLineArta1(Ax(44) - InsertSize, Ay(44) - InsertSize, 0)
 		End If
 		DrawLineArta1(Ax(25), Ay(25) - InsertSize + 0.5, 0)
