@@ -78,7 +78,7 @@ Public Class BA012_Frm_立體摺邊上蓋盒
         AX(14) = AX(13) + (A_SIZE * 2)
         AY(14) = AY(13)
         AX(15) = AX(14)
-        AY(15) = AY(14) - (CarS - (A_SIZE * 2))
+        AY(15) = AY(14) - CarS
         AX(16) = AX(15) - (A_SIZE * 2)
         AY(16) = AY(15)
         AX(17) = AX(16)
@@ -972,7 +972,7 @@ Public Class BA012_Frm_立體摺邊上蓋盒
         X2 = AX(9)
         Y1 = AY(9)
         X1 = AY(6)
-        Call SizelineH1(Y1, X2, X1, -WF - 2, X1 - WF - 2, 0)
+        Call SizelineH1(Y1, X2, X1, -WF - 2, X1 - Hf - 2, 0)
         X2 = AX(6)
         Y1 = AY(6)
         X1 = AY(2)
