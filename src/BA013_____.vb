@@ -218,7 +218,7 @@ Public Class BA013_Frm_開窗蓋盒
         Bx(15) = Ax(36) : By(15) = By(14)
         Bx(16) = Bx(15) : By(16) = Ay(13) - 0.5
         Bx(17) = Ax(14) : By(17) = By(16)
-        Bx(18) = Bx(17) : By(18) = By(17)
+        Bx(18) = Bx(14) : By(18) = By(14)
         Call LineGOB(Bx, By, 14, 18, 10, 0, 0, 0)
 
         Bx(19) = Ax(36) : By(19) = Ay(36) + 0.5
