@@ -271,7 +271,7 @@ Partial Public Class BA016_Frm_天地蓋盒
                 Ax(1) = x + F_GuideRDv : Ay(1) = y
                 Ax(2) = Ax(1) : Ay(2) = Ay(1) - (L - r)
                 Ax(3) = Ax(2) + r : Ay(3) = Ay(2) - r
-                Ax(4) = Ax(3) + w1A : Ay(4) = Ay(3) - r
+                Ax(4) = Ax(3) + w1A : Ay(4) = Ay(2) - r
                 Ax(5) = Ax(3) + W2A : Ay(5) = Ay(1) - w
                 Ax(6) = Ax(1) + (w - F_GuideRDv) : Ay(6) = Ay(5)
                 Ax(7) = Ax(0) + w : Ay(7) = Ay(1)
