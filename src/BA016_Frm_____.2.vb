@@ -153,7 +153,7 @@ Partial Public Class BA016_Frm_天地蓋盒 : Inherits SeltaRia.frmBase
             DX(2) = Ax(27) : DY(2) = Ay(27)
             DX(3) = Ax(57) : DY(3) = Ay(57)                 ' ~(座標56~67)
             DX(4) = Ax(72) : DY(4) = Ay(72)
-            DX(5) = Ax(12) : DY(5) = Ay(14)
+            DX(5) = Ax(12) : DY(5) = Ay(12)
             LineGOB(DX, DY, 1, 5, 0, 10, 0, 0)
             DX(6) = Ax(12) : DY(6) = Ay(12)
             ' The artwork area reaches 0.5 beyond the outline. At the flap ends it reaches 1.0,
@@ -192,7 +192,7 @@ Partial Public Class BA016_Frm_天地蓋盒 : Inherits SeltaRia.frmBase
         End If
         '----------------導引線 攤開的一半形狀
         If Chk_GuideLine_A.Checked = True And doc1.Pages.Count = 1 Then   ' 第二頁以後不設定參考線
-            GuideLine(Ax(89), 1)
+            GuideLine(Ax(88), 1)
             GuideLine(Ax(89), 1)
             GuideLine(Ax(5), 1)
             GuideLine(Ax(6), 1)
@@ -217,13 +217,13 @@ Partial Public Class BA016_Frm_天地蓋盒 : Inherits SeltaRia.frmBase
             GuideLine(Ay(65), 0)
         End If
         If Chk_CutLine_A.Checked = True Then
+            With DRAW.ActivePage.Layers(My.Resources.裁切線)
+                .Activate()
+            End With
             crv = DRAW.ActiveDocument.CreateCurve
             ' A fresh curve and start segment are made, so the cut marks do not join the outline
             ' shape.
             sX = DRAW.ActiveLayer.CreateLineSegment(Ax(88), Ay(88), Ax(88), Ay(88))
-            With DRAW.ActivePage.Layers(My.Resources.裁切線)
-                .Activate()
-            End With
             ' Marks are placed along the outer Y of the upper flaps, Ay(19), then the lower flaps,
             ' Ay(64), then the columns at Ax(41) and Ax(87). The last argument differs for each of
             ' these four runs.
