@@ -148,7 +148,7 @@ Partial Public Class BA016_Frm_天地蓋盒
             PaperSize = 0.25
             PaperSizeA = 0.25
         ElseIf RadioButtonA4A.Checked = True Then
-            PaperSize = Val(TextBox8.Text) / 10
+            PaperSize = Val(Tex_PaperDepthA.Text) / 10
             PaperSizeA = PaperSize
         End If
         ' In the folded-edge variant a TextBox7 value above 5 is replaced by 2.5 times the
