@@ -28,7 +28,7 @@ Public Class BA023_Frm_外箱
             DrawLineArta1(AX(4), AY(4) + H2, 2)
             DrawLineArta1(AX(4), AY(5) - H5, 2)
         Else
-            DrawLineArta1(AX(4), AY(4) - H5, 2)
+            DrawLineArta1(AX(4), AY(5) - H5, 2)
         End If
         DrawLineArta1(AX(4), AY(4) + H1, 2)
         DrawLineArta1(AX(4), AY(4), 2)
@@ -168,6 +168,7 @@ Public Class BA023_Frm_外箱
         '畫K線
         crv = DRAW.ActiveDocument.CreateCurve
         SX = DRAW.ActiveLayer.CreateLineSegment(AX(0), AY(0), AX(0), AY(0))
+        SX.Delete()
         K線()
 
         If Chk_GuideLine_A.Checked Then
@@ -382,8 +383,8 @@ Public Class BA023_Frm_外箱
             SizelineW1(AX(3), AY(3), AX(4), Y_half + 1, 0)
 
             SizelineH1(AY(0), AX(0), AY(9), -(X_half + InsertSize + 2), 0, 0)
-            SizelineH1(AY(0) + SW / 2, AX(0), AY(0), -(X_half + InsertSize + 2), 0, 0)
-            SizelineH1(AY(9) - SW / 2, AX(9), AY(9), -(X_half + InsertSize + 2), 0, 0)
+            SizelineH1(AY(0) + H1, AX(0), AY(0), -(X_half + InsertSize + 2), 0, 0)
+            SizelineH1(AY(9) - H8, AX(9), AY(9), -(X_half + InsertSize + 2), 0, 0)
 
             If RadioA1.Checked = True Then
             ElseIf RadioA5.Checked = True Then
