@@ -261,7 +261,7 @@ Public Class BA024_Frm_外箱A1斜邊
         ' starts 6 from the panel edge.
         If RadioA5.Checked Then
             插孔(AX(3) + (SW - FingW) / 2, AY(3) + (H2 / 2 / 2 + FingH), FingW, FingH, 1) 'SW1
-            插孔(AX(6) + (SW - FingW) / 2, AY(6) - (SL / 2 / 2), FingW, FingH, 1) 'SW2
+            插孔(AX(6) + (SW - FingW) / 2, AY(6) - (H5 / 2 / 2), FingW, FingH, 1) 'SW2
 
             半個插孔((AX(0) + HX - (FingH2 - 0.3)), AY(0) + (SW / 2) - PaperDep, FingH2, (FingW - FingH2) / 2, 0) '最右
             半個插孔((AX(3) - HX - 0.3), (AY(3) + (SW / 2) - (PaperDep)), FingH2, (FingW - FingH2) / 2, 0)
