@@ -51,7 +51,7 @@ Public Class BA025_Frm_插底糊底展示盒
                     End If
                 Else
                     If TongBuckChkBox.Checked = True Then
-                        .Image = My.Resources.PIC_展示盒_插底平面圖
+                        .Image = My.Resources.PIC_展示盒_糊底平面圖
                     Else
                         .Image = My.Resources.PIC_展示盒_糊底平面圖
 
@@ -320,6 +320,8 @@ Public Class BA025_Frm_插底糊底展示盒
             By(2) = Ay(23)
             LineGO1(Bx, By, 1, 2, 0)
         Else
+            Bx(1) = Ax(20) + InsertSize
+            By(1) = Ay(20) - Yb
             PastSide(Ax(20), Ay(20) - Yb, SH - Yb, InsertSize, "R")
         End If
 
@@ -434,11 +436,11 @@ Public Class BA025_Frm_插底糊底展示盒
             ' The crop marks share one curve and are copied into this segment at 731.
             sX = DRAW.ActiveLayer.CreateLineSegment(Ax(0), Ay(0), Ax(0), Ay(0))
 
-            DrawLineArta1(Ax(1), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(8), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(13), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(14), Ay(1) + SH + InsertSize, 3)
-            DrawLineArta1(Ax(20), Ay(1) + SH + InsertSize, 3)
+            DrawLineArta1(Ax(1), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(8), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(13), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(14), Ay(1) + SL + InsertSize, 3)
+            DrawLineArta1(Ax(20), Ay(1) + SL + InsertSize, 3)
             If PastLeftCheck.Checked Then
                 DrawLineArta1(Ax(21), Ay(1), 3)
             Else
