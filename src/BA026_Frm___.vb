@@ -25,12 +25,12 @@ Public Class BA026_Frm開放盒
         ' marks beyond the outermost folds on each side.
         Dim X1 As Single = AY(0) + SH1 + SD + SH1 + 0.5
         Dim X As Single = AX(0) - SH - SE - (SH1 - (B_Size)) - (B_Size * 2) - 0.5
-        Dim X2 As Single = AX(0) + SW + SH + SE + (SH1 - B_Size)
+        Dim X2 As Single = AX(0) + SW + SH + SE + (SH1 - B_Size) + (B_Size * 2) + 0.5
 
         DrawLineArta1(AX(0), X1, 3)
         DrawLineArta1(AX(0) - SH, X1, 3)
         DrawLineArta1(AX(0) - SH - SE, X1, 3)
-        DrawLineArta1(AX(0) - SH - SE - SH1 - B_Size, X1, 3)
+        DrawLineArta1(AX(0) - SH - SE - (SH1 - B_Size), X1, 3)
         DrawLineArta1(AX(0) + SW, X1, 3)
         DrawLineArta1(AX(0) + SW + SH, X1, 3)
         DrawLineArta1(AX(0) + SW + SH + SE, X1, 3)
@@ -45,7 +45,7 @@ Public Class BA026_Frm開放盒
         DrawLineArta1(AX(0), AY(0), 0)
         DrawLineArta1(AX(0) - SH, AY(0), 0)
         DrawLineArta1(AX(0) - SH - SE, AY(0), 0)
-        DrawLineArta1(AX(0) - SH - SE - SH1 - B_Size, AY(0), 0)
+        DrawLineArta1(AX(0) - SH - SE - (SH1 - B_Size), AY(0), 0)
         DrawLineArta1(AX(0) + SW, AY(0), 0)
         DrawLineArta1(AX(0) + SW + SH, AY(0), 0)
         DrawLineArta1(AX(0) + SW + SH + SE, AY(0), 0)
@@ -101,15 +101,15 @@ Public Class BA026_Frm開放盒
         InsertH = SE * 2
 
         ' Page size is the full flat layout plus 1 of margin on each side. For example, SW=10,
-        ' SH=5, B=0.2 gives SH1=4.8 and a width of (5+4.8+0.4)·2+10+2 = 32.4. With SD=8 the height
+        ' SH=5, SE=0, B=0.2 gives SH1=4.8 and a width of (5+4.8+0.4)·2+10+2 = 32.4. With SD=8 the height
         ' is 8+9.6+2 = 19.6.
-        wid_size = ((SH + SH1 + B_Size * 2) * 2) + SW + 2
+        wid_size = ((SH + SH1 + SE + B_Size * 2) * 2) + SW + 2
         heig_size = (SD + (SH1 * 2)) + 2
 
         Dim X As Single, Y As Single
         ' The origin sits far enough right to leave room for the left-hand side panel and ear plus
         ' the 1 margin.
-        X = SH1 + (SH + B_Size * 2) + 1
+        X = SH1 + (SH + SE + B_Size * 2) + 1
         Y = 1
 
         ' The page must exist before it is resized and before any layer on it is activated.
@@ -379,7 +379,7 @@ Public Class BA026_Frm開放盒
                 Lx(6) = Lx(0) : Ly(6) = Ly(5)
                 Lx(7) = Lx(6) - yW : Ly(7) = Ly(0) + H
             Case 1
-                Lx(1) = Lx(0) - yW : Ly(1) = Ly(0)
+                Lx(1) = Lx(0) : Ly(1) = Ly(0)
                 Lx(2) = Lx(1) - SW : Ly(2) = Ly(1)
                 Lx(3) = Lx(2) : Ly(3) = Ly(2) - SH
                 Lx(4) = Lx(3) + SW - yH : Ly(4) = Ly(3)
