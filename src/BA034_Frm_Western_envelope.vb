@@ -516,10 +516,11 @@ Public Class BA034_Frm_西式信封
         px(3) = RD(4)
         py(3) = RE(4)
 
-        ' Drawn straight onto the layer as its own shape, not into crv, so it does not get the
-        ' outline colour or name given to sX.
-        SeltaRia1.s1 = DRAW.ActiveLayer.CreateCurveSegment2(RD(3), RE(3), RD(4) - H3, RE(4), RD(4), RE(4), RD(4), RE(4))
-        SeltaRia1.s1.Fill.ApplyNoFill()
+        ' Added to crv like the other flap curves, so it gets the outline colour and name given
+        ' to sX.
+        With crv.CreateSubPath(RD(3), RE(3))
+            .AppendCurveSegment2(RD(4), RE(4), RD(4) - H3, RE(4), RD(4), RE(4))
+        End With
         LineGO1(RD, RE, 4, 5, 0)
 
         px(0) = RD(1) - MN * 2 / 3
