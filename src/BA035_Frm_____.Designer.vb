@@ -252,7 +252,7 @@ Partial Class BA035_Frm_歐式信封
         Me.RadioButton7.AccessibleName = Nothing
         resources.ApplyResources(Me.RadioButton7, "RadioButton7")
         Me.RadioButton7.BackgroundImage = Nothing
-        Me.RadioButton7.Checked = True
+        Me.RadioButton7.Checked = False
         Me.RadioButton7.Font = Nothing
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.TabStop = True
