@@ -24,6 +24,7 @@ Public Class BA035_Frm_歐式信封
         L1 = Val(TextBox3A.Text) / 10
         r0 = Val(TextBox4A.Text) / 10
         wm = Val(TextBox5A.Text) / 10
+        If L1 = 0 OrElse r0 = 0 OrElse wm = 0 Then Exit Sub
 
         L = T : W = Int(S / 7)
 
@@ -357,7 +358,7 @@ Public Class BA035_Frm_歐式信封
             GuideLine(Y1(1), 0)
             GuideLine(Y1(11), 0)
             GuideLine(Y1(14), 0)
-            GuideLine((Y1(14) + 0.5), 0)
+            GuideLine((Y1(14) - 0.5), 0)
 
         End If
 
