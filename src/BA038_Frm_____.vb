@@ -107,8 +107,6 @@ Public Class BA038_Frm_多邊酒盒
 		Ply = 0.1
 
 		size = 0.8
-		size1 = SW / 2 - B_Size
-		If size1 > (SW - B_Size) Then size1 = SW - B_Size
 
 		' B_Size is read by K線 and the ears, so it has to be set before they run. If no option is
 		' checked, A_Size and B_Size keep their earlier values. With A4A, a typed 3 gives 0.3.
@@ -125,6 +123,8 @@ Public Class BA038_Frm_多邊酒盒
 			A_Size = Val(Tex_PaperDepthA.Text) / 10
 			B_Size = Val(Tex_PaperDepthA.Text) / 10
 		End If
+		size1 = SW / 2 - B_Size
+		If size1 > (SW - B_Size) Then size1 = SW - B_Size
 
 
 		'-----------------------------------------
