@@ -21,7 +21,7 @@ Public Class BA040_Frm_錐形盒
 
         ' This is AY(2) plus the 0.3 notch depth plus a 0.5 margin.
         l1 = AY(0) + SW * 2 + 0.3 + 0.5
-        t1 = AY(14) - 0.3
+        t1 = AY(14) - 0.3 - 0.5
 
         ' These work out to l2 = 1 and t2 = wid_size - 1, so the side crop marks sit 1 inside each
         ' page edge. For example, with SD=7 and W1=1: 16-14-1=1 and 16+21-1=36.
@@ -78,6 +78,7 @@ Public Class BA040_Frm_錐形盒
     End Sub
     Public Overrides Sub Go開始繪製()
 
+        If Val(txtSH.Text) = 0 Then Exit Sub
         If OpenDRAW() = False Then Exit Sub
         ' The form is minimized before drawing begins.
         Me.WindowState = FormWindowState.Minimized
