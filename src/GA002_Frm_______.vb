@@ -410,15 +410,6 @@ Public Class GA002_Frm_左右支架型二
         Sh2 = SH / 2
         SLa2 = SL / 2
         RLwd = (SW - Swa) / 2
-        ' Margins of 3 cm or less take the slot size from the margin minus one board thickness,
-        ' halved. Wider margins use a third. RLwd 2 with Paper_Depth 0.2 gives O_Size 0.9, and
-        ' RLwd 6 gives 2.
-        If RLwd <= 3 Then
-            O_Size = (RLwd - Paper_Depth) / 2
-        Else
-            O_Size = RLwd / 3
-        End If
-
         If RadioButtonA1A.Checked = True Then
             Paper_Depth = 0.1
         ElseIf RadioButtonA2A.Checked = True Then
@@ -427,6 +418,15 @@ Public Class GA002_Frm_左右支架型二
             Paper_Depth = 0.3
         ElseIf RadioButtonA4A.Checked = True Then
             Paper_Depth = Val(Tex_PaperDepthA.Text) / 10
+        End If
+
+        ' Margins of 3 cm or less take the slot size from the margin minus one board thickness,
+        ' halved. Wider margins use a third. RLwd 2 with Paper_Depth 0.2 gives O_Size 0.9, and
+        ' RLwd 6 gives 2.
+        If RLwd <= 3 Then
+            O_Size = (RLwd - Paper_Depth) / 2
+        Else
+            O_Size = RLwd / 3
         End If
 
         '尺寸台紙
