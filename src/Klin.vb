@@ -150,7 +150,7 @@ Module 零件
                 KLX(4) = LineX(4)
                 KLY(4) = LineY(4)
                 With crv.CreateSubPath(LineX(5), LineY(5))
-                    .AppendCurveSegment2(LineX(4), LineY(4), KLX(3), KLY(4), _
+                    .AppendCurveSegment2(LineX(4), LineY(4), KLX(1), KLY(1), _
                                         LineX(4), LineY(4))
                 End With
 
@@ -344,6 +344,7 @@ ByRef RL As Short, _
                 RadStartx = RadEndx + (RadiusLong - RadSize)
                 RadStarty = RadEndy
         End Select
+        If RL <> 0 Then RadPtx = RadEndx : RadPty = RadEndy
         With crv.CreateSubPath(Rad_X1, Rad_Y1)
             .AppendCurveSegment2(RadEndx, RadEndy, RadStartx, RadStarty, _
             RadPtx, RadPty)
@@ -784,6 +785,7 @@ ByVal LR As Short, ByVal Dh As Short)
                 End If
                 EarX1 = LineX(6) + C2
                 EarX2 = LineY(5)
+                LineX(11) = LineX(10) : LineY(11) = LineY(10)
 
             Case 3
                 LineX(1) = x
@@ -810,6 +812,7 @@ ByVal LR As Short, ByVal Dh As Short)
                 LineY(9) = LineY(2)
                 LineX(10) = LineX(1) - BoxWidthSize
                 LineY(10) = y
+                LineX(11) = LineX(10) : LineY(11) = LineY(10)
 
                 EarX1 = LineX(5) - C2
                 EarX2 = LineY(6)
@@ -828,6 +831,10 @@ ByVal LR As Short, ByVal Dh As Short)
                 LineY(6) = LineY(2)
                 LineX(7) = LineX(1) - BoxWidthSize
                 LineY(7) = LineY(2)
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                LineX(11) = LineX(7) : LineY(11) = LineY(7)
             Case 6
                 LineX(1) = x
                 LineY(1) = y
@@ -847,6 +854,10 @@ ByVal LR As Short, ByVal Dh As Short)
                 ElseIf Dh = 2 Then
                     LineY(7) = LineY(1) - Er
                 End If
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                LineX(11) = LineX(7) : LineY(11) = LineY(7)
         End Select
 
         ' The outline has three parts: straight edges through points 1 to 5, one curve from point
@@ -1036,6 +1047,11 @@ ByVal LR As Short, ByVal Dh As Short)
                 LineY(6) = LineY(2)
                 LineX(7) = LineX(1) - BoxWidthSize
                 LineY(7) = LineY(2)
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                LineX(11) = LineX(7) : LineY(11) = LineY(7)
+                EarX1 = LineX(5) : EarX2 = LineY(5)
             Case 6
                 LineX(1) = x
                 LineY(1) = y
@@ -1055,6 +1071,11 @@ ByVal LR As Short, ByVal Dh As Short)
                 ElseIf Dh = 2 Then
                     LineY(7) = LineY(1) - Er
                 End If
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                LineX(11) = LineX(7) : LineY(11) = LineY(7)
+                EarX1 = LineX(5) : EarX2 = LineY(5)
         End Select
 
         ' LineY and LineX are passed in swapped order, so each point is drawn with its computed Y
@@ -1069,9 +1090,9 @@ ByVal LR As Short, ByVal Dh As Short)
 
         LineGO1(LineY, LineX, 6, 11, 0)
         SeltaRia1.Kline_X(1) = LineY(2)
-        SeltaRia1.Kline_Y(1) = LineY(2)
-        SeltaRia1.Kline_X(2) = LineX(9)
-        SeltaRia1.Kline_Y(2) = LineY(9)
+        SeltaRia1.Kline_Y(1) = LineX(2)
+        SeltaRia1.Kline_X(2) = LineY(9)
+        SeltaRia1.Kline_Y(2) = LineX(9)
     End Sub
     ''' <summary>
     ''' Parameters arrive as (y, x) and the arrays are drawn swapped, so the start point lands at
@@ -1229,6 +1250,10 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
                 LineY(6) = LineY(2)
                 LineX(7) = LineX(1) - BoxWidthSize
                 LineY(7) = LineY(2)
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                EarX1 = LineX(5) : EarX2 = LineY(5)
             Case 6
                 LineX(1) = x
                 LineY(1) = y
@@ -1248,6 +1273,10 @@ ByVal B_Size As Single, ByVal LR As Short, ByVal Dh As Short)
                 ElseIf Dh = 2 Then
                     LineY(7) = LineY(1) - Er
                 End If
+                LineX(8) = LineX(7) : LineY(8) = LineY(7)
+                LineX(9) = LineX(7) : LineY(9) = LineY(7)
+                LineX(10) = LineX(7) : LineY(10) = LineY(7)
+                EarX1 = LineX(5) : EarX2 = LineY(5)
         End Select
         LineGO1(LineY, LineX, 1, 5, 0)
 
