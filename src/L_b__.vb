@@ -245,7 +245,7 @@ Public Class BA039_Frm_立方盒
         Call LineGO1(X, Y, 7, 8, 1)
         X(9) = AX(8) : Y(9) = AY(8)
         X(10) = AX(21) : Y(10) = AY(21)
-        Call LineGO1(X, Y, 8, 10, 1)
+        Call LineGO1(X, Y, 9, 10, 1)
         X(11) = AX(11) : Y(11) = AY(11)
         X(12) = AX(18) : Y(12) = AY(18)
         Call LineGO1(X, Y, 11, 12, 1)
