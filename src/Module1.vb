@@ -277,7 +277,7 @@ Module Module1
                 Lox(6) = Lox(5)
                 Loy(6) = Loy(2)
                 Lox(7) = Lox(1) + BoxWidthSize
-                If Dh = 0 Then
+                If Dh <> 2 Then
                     Loy(7) = Loy(1)
                 ElseIf Dh = 2 Then
                     Loy(7) = Loy(1) - X_
@@ -311,7 +311,7 @@ Module Module1
         ' 0.
         GO(2) = TongueBuckle(Lox(1), Loy(1) - UH, TL, tw, TR, UpDown)
         LineGO1(Lox, Loy, 2, 3, 0)
-        Return GO(4)
+        Return GO(2)
 
     End Function
     ''' <summary>
@@ -925,6 +925,7 @@ Module Module1
             XM6 = XL1 + (EarSize - 圓弧出 - (KeepDe + XUP))
             XM7 = YL1 - YL2
             .DrawCurveLineTo(CorelCentimeters(XM6), CorelCentimeters(XM7))   '底邊左
+            .EndDrawCurve()
         End With
 
         LeftRadian(XM6 + 圓弧出, XM7 + 圓弧出, 圓弧出, 0, 2, 0)
@@ -979,6 +980,7 @@ Module Module1
         With SeltaRia1.Corelshell
             .BeginDrawCurve(CorelCentimeters(XL6 + EarSize + 圓弧出), CorelCentimeters(YL6 - YL2))
             .DrawCurveLineTo(CorelCentimeters(XR6 - EarSize - 圓弧出), CorelCentimeters(YL6 - YL2))
+            .EndDrawCurve()
         End With
         LeftRadian(XR6 - EarSize, YL6 - YL2 + 圓弧出, 圓弧出, 0, 2, 0)
         With SeltaRia1.Corelshell
@@ -1270,7 +1272,7 @@ Module Module1
                 Lox(6) = Lox(5)
                 Loy(6) = Loy(2)
                 Lox(7) = Lox(1) + BoxWidthSize
-                If Dh = 0 Then
+                If Dh <> 2 Then
                     Loy(7) = Loy(1)
                 ElseIf Dh = 2 Then
                     Loy(7) = Loy(1) - X_
