@@ -16,6 +16,9 @@ Public Class OA002_Frm_物件裁切線
             Dim ObjY As Single
             Dim ObjW As Single
             Dim ObjH As Single
+            DRAW.Unit = 4
+            iSelect = DRAW.ActiveDocument
+            iSelect.Unit = 4
             ObjX = SelectionR.LeftX
             ObjY = SelectionR.TopY
             ObjW = SelectionR.SizeWidth
