@@ -29,7 +29,7 @@ Public Class OA006_Frm_光碟圓標
         doc1.MasterPage.SetSize(CLx, CLy)
 
         DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate()
-        UsersName(0.3, 0.3, SL * 10 & " X " & SW * 10 & " X " & SH * 10 & "mm")
+        UsersName(0.3, 0.3, D1 * 10 & " X " & H1 * 10 & " X " & W * 10 & "mm")
 
         With Corelshell
             ReDim OL(3), CX(3), CY(3)
@@ -83,7 +83,7 @@ Public Class OA006_Frm_光碟圓標
 
             LineGO(JN_X, JN_Y, 0, 1, 0)
             LineGO(JN_X, JN_Y, 2, 3, 0)
-            With DRAW.ActivePage.Layers(My.Resources.尺寸台紙)
+            With DRAW.ActivePage.Layers(My.Resources.十字標)
                 .Editable = False
             End With
 
