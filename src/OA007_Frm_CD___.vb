@@ -124,7 +124,7 @@ Public Class OA007_Frm_CD上下標
             x1_H = 0 - LPY
             y02_H = x1_H + BT_Width
             x1_W = y01_H + BT_Length
-            Call 方塊(x1_H, y01_H, y02_H, x1_W, 0) 'BG1-固定側框
+            Call 方塊(y01_H, x1_H, x1_W, y02_H, 0) 'BG1-固定側框
 
             If CheckBox5.Checked Then
                 y01_H = x1_W
@@ -281,7 +281,7 @@ Public Class OA007_Frm_CD上下標
                     Px(7) = Px(6)
                     Py(7) = LineW32
                     Px(8) = Px(5)
-                    Py(8) = Py(2)
+                    Py(8) = Py(7)
                     Px(9) = Px(5)
                     Py(9) = Py(5)
                     Call LineGOB(Px, Py, 5, 9, 0, 10, 0, 0)
@@ -482,8 +482,8 @@ Public Class OA007_Frm_CD上下標
                     Call SizelineW1(DimenL2, DimenW2, DimenH2, 2, 0)
                 Else
                     DimenW2 = y02_H
-                    DimenL2 = y01_H + BT_Length
-                    DimenH2 = x1_W - BT_Length
+                    DimenL2 = y01_H
+                    DimenH2 = x1_W
                     Call SizelineW1(DimenL2, DimenW2, DimenH2, 2, 0)
                 End If
                 If CheckBox5.Checked Then
@@ -493,7 +493,7 @@ Public Class OA007_Frm_CD上下標
                     Call SizelineH1(DimenL1, DimenH1, DimenW1, 2, 0, 0)
                     DimenH1 = y01_H
                     DimenL1 = x1_H
-                    DimenW1 = y02_H - BT_Length
+                    DimenW1 = y02_H
                     Call SizelineH1(DimenL1, DimenH1, DimenW1, 2, 0, 0)
                 Else
                     DimenH1 = y01_H
@@ -533,8 +533,10 @@ Public Class OA007_Frm_CD上下標
         '*************輔助想繪製 START *************
         If Chk_GuideLine_A.Checked Then
             If CheckBox6.Checked And CheckBox7.Checked Then
-                ' LineW11 and LineW12 are set only in the cut-line step. With Chk_Buld_A unchecked
-                ' they are still 0, and these guides fall at 0.2, 0, 0 and -0.2.
+                ' LineW11 and LineW12 use the same formulas as in the cut-line step, so these
+                ' guides are placed the same way whether or not Chk_Buld_A is checked.
+                LineW11 = 0 - LPY - 0.2
+                LineW12 = LineW11 + BT_Length + 0.4
                 Call GuideLine(LineW11 + 0.2, 0)
                 Call GuideLine(LineW11, 0)
                 Call GuideLine(LineW12, 0)
@@ -574,6 +576,8 @@ Public Class OA007_Frm_CD上下標
                     Call GuideLine(y32_W + 0.2, 1)
                 End If
             ElseIf CheckBox7.Checked Then
+                LineW31 = 0 - LPY - 0.2
+                LineW32 = LineW31 + T_Width + 0.4
                 Call GuideLine(y11_W - 0.2, 1)
                 Call GuideLine(y11_W, 1)
                 Call GuideLine(y12_W, 1)
@@ -585,15 +589,16 @@ Public Class OA007_Frm_CD上下標
                 Call GuideLine(LineW32 - 0.2, 0)
                 Call GuideLine(LineW32, 0)
             ElseIf CheckBox6.Checked Then
-
+                LineW11 = 0 - LPY - 0.2
+                LineW12 = LineW11 + BT_Length + 0.4
                 y01_W = 0 - LPX
                 y02_W = y01_W + BT_Length
                 Call GuideLine(y01_W - 0.2, 1)
                 Call GuideLine(y01_W, 1)
                 Call GuideLine(y02_W, 1)
                 If CheckBox5.Checked Then
-                    Call GuideLine(y02_W - y01_W, 1)
-                    Call GuideLine(y02_W - y01_W + 0.2, 1)
+                    Call GuideLine(y02_W + BT_Length, 1)
+                    Call GuideLine(y02_W + BT_Length + 0.2, 1)
                 Else
                     Call GuideLine(y02_W + 0.2, 1)
                 End If
