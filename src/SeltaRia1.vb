@@ -249,7 +249,6 @@ Module SeltaRia1
                 'LineGO1列出起始點
                 LineGO1(pts, ptt, 3, 4, 0)
             Case 2 '右邊右上耳
-                MsgBox("aDFAF")
                 'Rextx, Rexty
                 Rextx = Rl2x - (rearw - ply - R)
                 Rexty = Rl2y - Dezx
@@ -281,6 +280,10 @@ Module SeltaRia1
                 Rey = Rl2y - SW - UpCover + ply * 2
                 Reffx = Rl2x - (rearw - ply - R)
                 Reffy = Rl2y - SW - UpCover + Dezx + ply * 2
+                pts(6) = Rex : ptt(6) = Rey
+                pts(7) = Reffx : ptt(7) = Reffy
+                'LineGO列出起始點
+                LineGO(pts, ptt, 6, 7, 0)
         End Select
         Return Shapes(6)
     End Function
