@@ -54,6 +54,8 @@ Friend Class 開數模數換算機FRM
             MsgBox("值為零")
             ' Clear the old layout so a drawing from earlier inputs is not left on screen.
             w.Clear(Drawing.Color.White)
+            p1.Dispose()
+            w.Dispose()
             Exit Sub
         End If
 
@@ -133,9 +135,9 @@ Friend Class 開數模數換算機FRM
         HowMany_H_VERT = SmallModel
         RotateMax_H = 0
         If NewCanvasWidth = 0 And NewCanvasHeight = 0 Then
-            RotateMax_V = 0
-            Max_Many_V_W_model = 0
-            Max_Many_V_H_model = 0
+            RotateMax_H = 0
+            Max_Many_H_W_model = 0
+            Max_Many_H_H_model = 0
         Else
             If NewCanvasHeight >= NewCanvasWidth Then '橫 寬>長
                 RotateM_Many_V = 垂直法模數(PaperHeight, NewCanvasHeight, PEHeight_Real, PEWidth_Real, BigModel, SmallModel, RemainderW, RemainderH) '垂直 
@@ -223,7 +225,7 @@ Friend Class 開數模數換算機FRM
 
         ' If the width at that scale overflows the box, rescale to fit the width instead.
         If Val(Text1_0.Text) * ScaleOfBox > Picture2.Width - 10 Then
-            ScaleOfBox = CSng(Picture2.Width / Val(Text1_0.Text))
+            ScaleOfBox = CSng((Picture2.Width - 10) / Val(Text1_0.Text))
         End If
 
         ' Pixel offset of the sheet's top-left corner inside Picture2.
