@@ -714,6 +714,7 @@ Public Class BA021_Frm_心鎖盒
         Call GuideLine(AX(3), 1)
         Call GuideLine(AX(5), 1)
         Call GuideLine(AX(7), 1)
+        Call GuideLine(AX(8), 1)
         '==============綠色導孔   End======================
         Call GuideLine(AX(10), 1)
         Call GuideLine(AX(12), 1)
