@@ -216,7 +216,7 @@ Partial Module mainModule
                 KeyPointY(2) = KeyPointY(1) - (TonH底角邊 - 三角型傾斜)
 
                 KeyPointX(3) = KeyPointX(2) + TonH三角邊
-                KeyPointY(3) = KeyPointY(2) - (TonH底角邊 - 三角型傾斜)
+                KeyPointY(3) = KeyPointY(2) - TonH三角邊
 
                 ' Points 7 to 4 are placed backward from the far end, so they must be set before
                 ' the line and curve calls that use them.
