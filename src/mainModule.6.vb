@@ -69,7 +69,6 @@ Partial Module mainModule
                 With crv.CreateSubPath(Xs(2), Ys(2))
                     .AppendCurveSegment2(Xs(2) + SinDep + SinW, Ys(2) + SinDep, Xs(2), Ys(2), Xs(2) + SinW, Ys(2) + SinDep)
                 End With
-                LineGO1(Xs, Ys, 3, 6, 0)
                 LineGO1(Xs, Ys, 3, 4, 0)
                 LineGO1(Xs, Ys, 5, 6, 0)
 
