@@ -178,8 +178,8 @@ Partial Module mainModule
         Dim uup As Object, idd As Object, Dup As Object
         Dim hd As Double = h, yd As Double = y
         uup = DRAW.CreateSnapPoint(x, y)
-        ' h is used directly as the second point's x coordinate.
-        idd = DRAW.CreateSnapPoint(hd, yd)
+        ' h is the width from x to the second point.
+        idd = DRAW.CreateSnapPoint(x + hd, yd)
         Dup = DRAW.ActiveLayer.CreateLinearDimension(DRAW.cdrLinearDimensionType.cdrDimensionHorizontal, uup, idd, True, x, y, DRAW.cdrDimensionStyle.cdrDimensionStyleDecimal, Units:=DRAW.cdrDimensionLinearUnits.cdrDimensionUnitCentimeters)
         ' Places the text 1 unit below y.
         Dup.Dimension.TextShape.SetPosition(x + hd / 2, y - 1)
