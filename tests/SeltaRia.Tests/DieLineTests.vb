@@ -116,7 +116,8 @@ Public Class DieLineTests
     ''' halves of the hanger, 斜蓋盒's lid folds on the back, 斜蓋盒糊底型 has the glued bottom of the other
     ''' 糊底 boxes, the glue flaps of 三角盒金字塔型 and of 三角盒開放式's bottom fold on their hinges,
     ''' 手提袋's glue flap folds along the bag's whole height, 封面's wrap folds over the boards and
-    ''' its corners are cut off across theirs.
+    ''' its corners are cut off across theirs, 西式信封's left fold curve is cut with its outline,
+    ''' 立體摺邊盒's right notch is as deep as its left.
     ''' </summary>
     <Theory>
     <InlineData("盒型", "開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
@@ -128,6 +129,8 @@ Public Class DieLineTests
     <InlineData("盒型", "三角盒金字塔型", "", "14.573,2,18.573,12.263")>
     <InlineData("盒型", "三角盒開放式", "", "14.7,7.896,11.7,2.7;11.7,2.7,8.7,7.896")>
     <InlineData("手提袋", "手提袋", "", "3,1,3,41.8")>
+    <InlineData("信封", "西式信封", "2.2,12.1,2.2,15.57", "")>
+    <InlineData("盒型", "立體摺邊盒", "31.1,52.575,30.9,52.575", "")>
     <InlineData("書本", "封面", "1,22.42,3.58,25;32.52,1,35.1,3.58", "2.5,2.5,2.5,23.5;33.6,2.5,33.6,23.5;2.5,2.5,33.6,2.5;2.5,23.5,33.6,23.5")>
     Public Sub PartsStandWhereTheirPointsPutThem(tab As String, entry As String, cuts As String, creases As String)
         Dim fm As frmBase = DrawingTests.Open(tab, entry)
@@ -139,6 +142,20 @@ Public Class DieLineTests
                 Assert.True(Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
             Next
         Next
+    End Sub
+
+    ''' <summary>An option turned from its default keeps the outline closed and on the page: 吊掛盒's glue flap on the left, 光碟上下標's base alone.</summary>
+    <Theory>
+    <InlineData("盒型", "吊掛盒插底型", "PastLeft_Check")>
+    <InlineData("其他", "光碟上下標", "CheckBox7")>
+    Public Sub OptionsKeepTheDieLineOnThePage(tab As String, entry As String, optionName As String)
+        Dim fm As frmBase = DrawingTests.Open(tab, entry)
+        Dim chosen As Object = fm.Controls.Find(optionName, True).Single()
+        chosen.Checked = Not chosen.Checked
+        fm.Button1.PerformClick()
+        fm.Close()
+        Assert.Empty(OpenEnds())
+        Assert.Equal(0, PastThePage())
     End Sub
 
     ''' <summary>卷宗夾標準型 draws the folder of 卷宗夾摺邊型 without its folded edges.</summary>
