@@ -89,7 +89,7 @@ Partial Class BA016_Frm_天地蓋盒
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
-    ' Points, dimension ends, derived sizes and page placement that A.vb and BA016_Frm_____.2.vb share.
+    ' Points, dimension ends, derived sizes and page placement that HeavenEarthBox and HeavenEarthHEMBox share.
     Dim DX(40), DY(40) As Single
     Dim kx1, kx2, ky1 As Single
     Dim SH1, SR1, YC As Single
