@@ -165,7 +165,7 @@ Public Class BA008_Frm_手提盒塑膠提把
         End If
         SetNewPage()
         MoveX = -Int(SW / 3 * 100) / 100 * 2 - (InsertSize - 0.3) / 2 - 1
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
 
         '1.===================================面(1)=========================================
         Call SeltaRia1.doc1.MasterPage.SetSize(Wid_Size, Heig_Size)

@@ -451,7 +451,7 @@ Public Class BA013_Frm_開窗蓋盒
             Movey = -(SH + InsertSize + 1)
         End With
 
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
         SetNewPage()
         doc1.MasterPage.SetSize(Wid_Size, Heig_size)
         DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate()

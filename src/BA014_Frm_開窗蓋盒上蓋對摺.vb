@@ -480,7 +480,7 @@ Public Class BA014_Frm_開窗蓋盒上蓋對摺
         End With
 
         ' 4 selects centimetres. This matches the /10 applied to every millimetre input.
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
 
         SetNewPage()
 

@@ -238,9 +238,9 @@ Partial Public Class BA016_Frm_天地蓋盒
     Public Sub SetNewPage(ByVal RL As Integer)
         Select Case RL
             Case 0
-                DRAW.Unit = 4
+                DRAW.Unit = cdrCentimeter
                 doc1 = DRAW.CreateDocument
-                doc1.Unit = 4
+                doc1.Unit = cdrCentimeter
                 lr1 = doc1.Pages(1).CreateLayer(My.Resources.製稿圖層)
                 lr1 = doc1.Pages(1).CreateLayer(My.Resources.尺寸台紙)
                 lr1 = doc1.Pages(1).CreateLayer(My.Resources.裁切線)

@@ -71,7 +71,7 @@ Public Class G003_左右_支架型三frm
       Heig_Size = SW + SH + 2   '(格板總寬)
 
       SetNewPage() '新頁面開啟
-      DRAW.Unit = 4
+      DRAW.Unit = cdrCentimeter
       ' The page size is set before anything is drawn, so all coordinates below lie inside
       ' Wid_Size by Heig_Size.
       SeltaRia1.doc1.MasterPage.SetSize(Wid_Size, Heig_Size)

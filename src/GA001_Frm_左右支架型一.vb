@@ -638,9 +638,9 @@ Public Class GA001_Frm_左右支架型一
         ' Sh=5, Sl=10, Baso_Bear=2 gives 51.
         Heig_Size = Sh + Sl * 2 + (Sl + Baso_Bear) * 2 + 2
         MoveY = -(Sh + Sl + Sl - 1)
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
         Dim st1 = DRAW.CreateDocument()
-        st1.Unit = 4
+        st1.Unit = cdrCentimeter
         st1.MasterPage.SetSize(Wid_Size, Heig_Size)
         lr1 = st1.Pages(1).CreateLayer(My.Resources.尺寸標示)
         lr1 = st1.Pages(1).CreateLayer(My.Resources.尺寸台紙)

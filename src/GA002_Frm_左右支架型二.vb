@@ -439,9 +439,9 @@ Public Class GA002_Frm_左右支架型二
         ' = 1 up to SH − 2·Paper_Depth + 1.
         MoveY = -1 - SH * 2  '主圖y位置
 
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
         Dim doc = DRAW.CreateDocument
-        doc.Unit = 4
+        doc.Unit = cdrCentimeter
         doc.MasterPage.SetSize(Wid_Size, Heig_Size)
         lr1 = doc.Pages(1).CreateLayer(My.Resources.尺寸台紙)
 

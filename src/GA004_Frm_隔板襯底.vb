@@ -32,9 +32,9 @@ Public Class GA004_Frm_隔板襯底
         wid = -1         '工作區域寬度
         leg = -1          '工作區域長度
 
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
         A1 = DRAW.CreateDocument
-        A1.Unit = 4
+        A1.Unit = cdrCentimeter
         A1.MasterPage.SetSize(Wid_size, Heig_size)
 
 

@@ -398,9 +398,9 @@ Public Class HA002_Frm_卷宗夾摺邊型
     Sub SetNewPage(ByVal RL As Integer)
         Select Case RL
             Case 0
-                DRAW.Unit = 4  '將繪圖尺寸改為公厘單位。
+                DRAW.Unit = cdrCentimeter  '將繪圖尺寸改為公厘單位。
                 doc1 = DRAW.CreateDocument()  '新增一頁空白的文件。
-                doc1.Unit = 4  '將文件的尺寸改為公厘單位。
+                doc1.Unit = cdrCentimeter  '將文件的尺寸改為公厘單位。
                 lr1 = doc1.Pages(1).CreateLayer(My.Resources.製稿圖層)
 
                 lr1 = doc1.Pages(1).CreateLayer(My.Resources.尺寸台紙)

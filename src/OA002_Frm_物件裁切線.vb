@@ -16,9 +16,9 @@ Public Class OA002_Frm_物件裁切線
             Dim ObjY As Single
             Dim ObjW As Single
             Dim ObjH As Single
-            DRAW.Unit = 4
+            DRAW.Unit = cdrCentimeter
             iSelect = DRAW.ActiveDocument
-            iSelect.Unit = 4
+            iSelect.Unit = cdrCentimeter
             ObjX = SelectionR.LeftX
             ObjY = SelectionR.TopY
             ObjW = SelectionR.SizeWidth
@@ -42,7 +42,7 @@ Public Class OA002_Frm_物件裁切線
                 SelectionR.Delete()
             End If
 
-            DRAW.Unit = 4
+            DRAW.Unit = cdrCentimeter
 
             If (ObjW = 0) Or (ObjH = 0) Then
                 MsgBox("請在DRAW內選取一個要製作裁切線的方塊。")
@@ -50,7 +50,7 @@ Public Class OA002_Frm_物件裁切線
             End If
 
             iSelect = DRAW.ActiveDocument
-            iSelect.Unit = 4
+            iSelect.Unit = cdrCentimeter
 
 
             '1 制外框線

@@ -71,7 +71,7 @@ Public Class OA007_Frm_CD上下標
         LPY = 0 '上邊界
         ' This unit must be set before SetSize and before any drawing, because every coordinate in
         ' this method is in cm.
-        DRAW.Unit = 4 'cm
+        DRAW.Unit = cdrCentimeter 'cm
         Call SetNewPage()
         doc1.MasterPage.SetSize(Dimension1, WR)
         DRAW.ActivePage.Layers(My.Resources.尺寸台紙).Activate

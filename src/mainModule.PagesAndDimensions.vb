@@ -57,9 +57,9 @@ Partial Module mainModule
     Sub SetNewPage()
 
         ' The unit is set before CreateDocument, then again on the new document.
-        DRAW.Unit = 4
+        DRAW.Unit = cdrCentimeter
         SeltaRia1.doc1 = DRAW.CreateDocument
-        SeltaRia1.doc1.Unit = 4
+        SeltaRia1.doc1.Unit = cdrCentimeter
 
 
         SeltaRia1.doc1.Pages(1).CreateLayer(My.Resources.製稿圖層)
