@@ -42,16 +42,10 @@ Public Class OA002_Frm_物件裁切線
                 SelectionR.Delete()
             End If
 
-            DRAW.Unit = cdrCentimeter
-
             If (ObjW = 0) Or (ObjH = 0) Then
                 MsgBox("請在DRAW內選取一個要製作裁切線的方塊。")
                 Exit Sub
             End If
-
-            iSelect = DRAW.ActiveDocument
-            iSelect.Unit = cdrCentimeter
-
 
             '1 制外框線
             A(1) = ObjX - mmB1
