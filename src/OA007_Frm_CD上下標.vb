@@ -532,11 +532,13 @@ Public Class OA007_Frm_CD上下標
 
         '*************輔助想繪製 START *************
         If Chk_GuideLine_A.Checked Then
+            ' The same formulas as in the cut-line step, so these guides are placed the same way
+            ' whether or not Chk_Buld_A is checked.
+            LineW11 = 0 - LPY - 0.2
+            LineW12 = LineW11 + BT_Length + 0.4
+            LineW31 = LineW11
+            LineW32 = LineW31 + T_Width + 0.4
             If CheckBox6.Checked And CheckBox7.Checked Then
-                ' LineW11 and LineW12 use the same formulas as in the cut-line step, so these
-                ' guides are placed the same way whether or not Chk_Buld_A is checked.
-                LineW11 = 0 - LPY - 0.2
-                LineW12 = LineW11 + BT_Length + 0.4
                 Call GuideLine(LineW11 + 0.2, 0)
                 Call GuideLine(LineW11, 0)
                 Call GuideLine(LineW12, 0)
@@ -576,8 +578,6 @@ Public Class OA007_Frm_CD上下標
                     Call GuideLine(y32_W + 0.2, 1)
                 End If
             ElseIf CheckBox7.Checked Then
-                LineW31 = 0 - LPY - 0.2
-                LineW32 = LineW31 + T_Width + 0.4
                 Call GuideLine(y11_W - 0.2, 1)
                 Call GuideLine(y11_W, 1)
                 Call GuideLine(y12_W, 1)
@@ -589,8 +589,7 @@ Public Class OA007_Frm_CD上下標
                 Call GuideLine(LineW32 - 0.2, 0)
                 Call GuideLine(LineW32, 0)
             ElseIf CheckBox6.Checked Then
-                LineW11 = 0 - LPY - 0.2
-                LineW12 = LineW11 + BT_Length + 0.4
+
                 y01_W = 0 - LPX
                 y02_W = y01_W + BT_Length
                 Call GuideLine(y01_W - 0.2, 1)
