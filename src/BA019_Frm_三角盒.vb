@@ -28,7 +28,7 @@ Public Class BA019_Frm_三角盒
         DrawLineArta1(AX(36), AY(36) + 0.5, 3)
         DrawLineArta1(AX(38), AY(38) + 1.5, 3)
         DrawLineArta1(AX(39), AY(39) + 0.5, 3)
-        DrawLineArta1(AX(40), AY(50) + 0.5, 3)
+        DrawLineArta1(AX(40), AY(40) + 0.5, 3)
         DrawLineArta1(AX(0), AY(0) + 0.5, 3)
         DrawLineArta1(AX(3), AY(3) + 1.5, 3)
         DrawLineArta1(AX(6), AY(6) + 0.5, 3)
@@ -160,7 +160,7 @@ Public Class BA019_Frm_三角盒
         ' 2: 3.031 and 1.75 for D7 = 3.5.
         ZY1 = Sqrt(D7 ^ 2 - ZX1 ^ 2)
         FrameW = (PointB_X + FrameH) * SW / PointB_X
-        FrameD = Atan(60) * FrameH
+        FrameD = Tan(60 * PI / 180) * FrameH
 
         ' Far end of the tongue. The tongue is 2 * Ply narrower than its TunkoW-wide slot: 1.8
         ' against 2.0.

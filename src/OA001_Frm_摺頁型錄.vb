@@ -5,7 +5,7 @@
 Public Class OA001_Frm_摺頁型錄
     Public Overrides Sub ShowPicture()
         With Me.PictureBox1
-            If RadioButton5.Checked = False Then
+            If RadioButton5.Checked = True Then
                 .Image = My.Resources.N摺
             Else
                 .Image = My.Resources.包摺
@@ -136,6 +136,7 @@ Public Class OA001_Frm_摺頁型錄
                 x = x + mmax
                 .AppendLineSegment(x, Bottomy(0))
             Next
+            .AppendLineSegment(x, Bottomy(1))
         End With
         ' The second loop walks x back to Rightx(0). The fold-line loop below starts from that
         ' value.
@@ -145,7 +146,7 @@ Public Class OA001_Frm_摺頁型錄
                 x = x - mmax
                 .AppendLineSegment(x, Bottomy(1))
             Next
-            .AppendLineSegment(Rightx(0), Bottomy(1))
+            .AppendLineSegment(Rightx(0), Bottomy(0))
         End With
 
         crv1.Curve.CopyAssign(crv)
@@ -473,8 +474,8 @@ Public Class OA001_Frm_摺頁型錄
 
             DrawLineArt(Rightx(0), Bottomy(0), 1)
             DrawLineArt(Rightx(0), Bottomy(0) - mmay, 1)
-            DrawLineArt(Rightx(0) + mmax * pgs, Bottomy(0), 2)
-            DrawLineArt(Rightx(0) + mmax * pgs, Bottomy(0) - mmay - 0.3, 2)
+            DrawLineArt(x, Bottomy(0), 2)
+            DrawLineArt(x, Bottomy(0) - mmay - 0.3, 2)
             sX.Curve.CopyAssign(crv)
 
             sX.Fill.ApplyNoFill()

@@ -7,8 +7,8 @@ Imports System.Windows.Forms
 <Collection("Program")>
 Public Class DieLineTests
 
-    ''' <summary>The straight pieces (x1, y1, x2, y2) of the die-line's shapes that are drawn in the cut colour, or else the creases.</summary>
-    Friend Shared Function Lines(cut As Boolean) As List(Of Double())
+    ''' <summary>The straight pieces (x1, y1, x2, y2) of the die-line's shapes, or of the layer named, that are drawn in the cut colour, or else the creases.</summary>
+    Friend Shared Function Lines(cut As Boolean, Optional layer As String = Nothing) As List(Of Double())
         Dim colour = {SeltaRia1.KnifeC, SeltaRia1.KnifeM, SeltaRia1.KnifeY, SeltaRia1.KnifeK}
         Dim found As New List(Of Double())
         Dim add As Action(Of CorelDRAW.Shape) =
@@ -25,7 +25,8 @@ Public Class DieLineTests
                     If path.Closed Then found.Add({x, y, path.StartX, path.StartY})
                 Next
             End Sub
-        DrawingTests.DieLine().Items.ForEach(add)
+        Dim drawn = If(layer Is Nothing, DrawingTests.DieLine(), New CorelDRAW.ShapeRange(DRAW.ActivePage.Layers(layer).Shapes))
+        drawn.Items.ForEach(add)
         Return found.Where(Function(l) Math.Abs(l(2) - l(0)) + Math.Abs(l(3) - l(1)) > 0.0001).ToList()
     End Function
 
@@ -117,7 +118,8 @@ Public Class DieLineTests
     ''' 糊底 boxes, the glue flaps of 三角盒金字塔型 and of 三角盒開放式's bottom fold on their hinges,
     ''' 手提袋's glue flap folds along the bag's whole height, 封面's wrap folds over the boards and
     ''' its corners are cut off across theirs, 西式信封's left fold curve is cut with its outline,
-    ''' 立體摺邊盒's right notch is as deep as its left.
+    ''' 立體摺邊盒's right notch is as deep as its left, 三角盒's side flap meets its triangle's edge, and
+    ''' 摺頁型錄's sheet has its side edges.
     ''' </summary>
     <Theory>
     <InlineData("盒型", "開窗蓋盒", "2,10,2,13;26.7,9.9,26.7,13.1", "")>
@@ -131,6 +133,8 @@ Public Class DieLineTests
     <InlineData("手提袋", "手提袋", "", "3,1,3,41.8")>
     <InlineData("信封", "西式信封", "2.2,12.1,2.2,15.57", "")>
     <InlineData("盒型", "立體摺邊盒", "31.1,52.575,30.9,52.575", "")>
+    <InlineData("盒型", "三角盒", "17.962,18.628,19.576,17.696;19.576,17.696,20.5,16.096", "")>
+    <InlineData("型錄", "摺頁型錄", "", "0,0,0,29.7;63,0,63,29.7")>
     <InlineData("書本", "封面", "1,22.42,3.58,25;32.52,1,35.1,3.58", "2.5,2.5,2.5,23.5;33.6,2.5,33.6,23.5;2.5,2.5,33.6,2.5;2.5,23.5,33.6,23.5")>
     Public Sub PartsStandWhereTheirPointsPutThem(tab As String, entry As String, cuts As String, creases As String)
         Dim fm As frmBase = DrawingTests.Open(tab, entry)

@@ -146,6 +146,22 @@ Public Class OptionTests
         Assert.Equal(frame.Select(Function(v) Math.Round(v, 2)), {bleed.LeftX, bleed.TopY, bleed.SizeWidth, bleed.SizeHeight}.Select(Function(v) Math.Round(v, 2)))
     End Sub
 
+    ''' <summary>The cut marks stand at the points they mark: 三角盒's above its left flap's tip, 包摺型錄's right ones beside its sheet's edge, which its narrowed panels bring in.</summary>
+    <Theory>
+    <InlineData("盒型", "三角盒", "", "6.538,20.494,6.538,20.994")>
+    <InlineData("型錄", "摺頁型錄", "RadioButton6", "63.3,29.7,63.8,29.7;63.3,-0.3,63.8,-0.3")>
+    Public Sub CutMarksStandAtThePointsTheyMark(tab As String, entry As String, layout As String, marks As String)
+        Dim fm As frmBase = DrawingTests.Open(tab, entry)
+        fm.Chk_CutLine_A.Checked = True
+        If layout <> "" Then CType(fm.Controls.Find(layout, True).Single(), RadioButton).Checked = True
+        fm.Button1.PerformClick()
+        fm.Close()
+        Dim drawn = DieLineTests.Lines(True, "裁切線").Concat(DieLineTests.Lines(False, "裁切線")).ToList()
+        For Each line In marks.Split(";"c)
+            Assert.True(DieLineTests.Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
+        Next
+    End Sub
+
     ''' <summary>A lower edition hides the options it lacks and draws none of them: 3 has no bleed and dimensions, 2 no cut marks either; the added forms hide the same through 版本限制.</summary>
     <Fact>
     Public Sub LowerEditionsLeaveOutTheOptionsTheyLack()
