@@ -70,9 +70,9 @@ Public Class BA008_Frm_手提盒塑膠提把
                 End If
             ElseIf PastRightCheck.Checked Then
                 If Me.RadioButton5.Checked Then
-                    .Image = My.Resources.pic_塑膠提把右糊糊底2
+                    .Image = My.Resources.pic_塑膠提把右糊插底1
                 Else
-                    .Image = My.Resources.pic_塑膠提把左糊插底1
+                    .Image = My.Resources.pic_塑膠提把右糊糊底2
                 End If
             End If
 

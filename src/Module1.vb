@@ -1440,6 +1440,10 @@ Module Module1
                 Loy(6) = Loy(2)
                 Lox(7) = Lox(1) - BoxWidthSize
                 Loy(7) = Loy(2)
+                Lox(8) = Lox(7) : Loy(8) = Loy(7)
+                Lox(9) = Lox(7) : Loy(9) = Loy(7)
+                Lox(10) = Lox(7) : Loy(10) = Loy(7)
+                斜角1 = Lox(6) : 斜角2 = Loy(6)
             Case 6 '耳在右上邊
                 Lox(1) = x
                 Loy(1) = y
@@ -1454,11 +1458,15 @@ Module Module1
                 Lox(6) = Lox(5)
                 Loy(6) = Loy(4)
                 Lox(7) = Lox(1) + BoxWidthSize
-                If Dh = 0 Then
+                If Dh <> 2 Then
                     Loy(7) = Loy(1)
                 ElseIf Dh = 2 Then
                     Loy(7) = Loy(1) - X_
                 End If
+                Lox(8) = Lox(7) : Loy(8) = Loy(7)
+                Lox(9) = Lox(7) : Loy(9) = Loy(7)
+                Lox(10) = Lox(7) : Loy(10) = Loy(7)
+                斜角1 = Lox(6) : 斜角2 = Loy(6)
         End Select
 
         LineGO1(Lox, Loy, 1, 5, 0)

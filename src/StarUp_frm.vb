@@ -509,7 +509,7 @@ Public Class StarUp_frm
                     Case My.Resources.Resources.光碟上下標
                         OA007_Frm_CD上下標.Show()
                     Case My.Resources.Resources.書眉頁碼
-
+                        Exit Sub
                     Case My.Resources.Resources.物件裁切線
                         OA002_Frm_物件裁切線.Show()
                     Case My.Resources.Resources.表格產生器
