@@ -458,8 +458,8 @@ Public Class OA001_Frm_摺頁型錄
             crv = DRAW.ActiveDocument.CreateCurve
             sX = DRAW.ActiveLayer.CreateLineSegment(x, Bottomy(2), x, Bottomy(0))
 
-            DrawLineArt(x, Bottomy(0), 3)
-            DrawLineArt(x, Bottomy(0) - mmay - 0.3, 0)
+            DrawLineArt(x, Bottomy(0), 0)
+            DrawLineArt(x, Bottomy(0) - mmay - 0.3, 3)
             For i = 1 To pgs
                 Select Case i
                     Case 1, 6, 7, 12
@@ -468,8 +468,8 @@ Public Class OA001_Frm_摺頁型錄
                         blend = 0
                 End Select
                 x = x + (mmax - blend)
-                DrawLineArt(x, Bottomy(0), 3)
-                DrawLineArt(x, Bottomy(0) - mmay - 0.3, 0)
+                DrawLineArt(x, Bottomy(0), 0)
+                DrawLineArt(x, Bottomy(0) - mmay - 0.3, 3)
             Next
 
             DrawLineArt(Rightx(0), Bottomy(0), 1)

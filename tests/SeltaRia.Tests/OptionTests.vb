@@ -146,10 +146,10 @@ Public Class OptionTests
         Assert.Equal(frame.Select(Function(v) Math.Round(v, 2)), {bleed.LeftX, bleed.TopY, bleed.SizeWidth, bleed.SizeHeight}.Select(Function(v) Math.Round(v, 2)))
     End Sub
 
-    ''' <summary>The cut marks stand at the points they mark: 三角盒's above its left flap's tip, 包摺型錄's right ones beside its sheet's edge, which its narrowed panels bring in.</summary>
+    ''' <summary>The cut marks stand at the points they mark: 三角盒's above its left flap's tip, 包摺型錄's right ones beside its sheet's edge, which its narrowed panels bring in, and its fold marks outside the sheet.</summary>
     <Theory>
     <InlineData("盒型", "三角盒", "", "6.538,20.494,6.538,20.994")>
-    <InlineData("型錄", "摺頁型錄", "RadioButton6", "63.3,29.7,63.8,29.7;63.3,-0.3,63.8,-0.3")>
+    <InlineData("型錄", "摺頁型錄", "RadioButton6", "63.3,29.7,63.8,29.7;63.3,-0.3,63.8,-0.3;62.8,30.2,62.8,30.7;62.8,-0.8,62.8,-1.3")>
     Public Sub CutMarksStandAtThePointsTheyMark(tab As String, entry As String, layout As String, marks As String)
         Dim fm As frmBase = DrawingTests.Open(tab, entry)
         fm.Chk_CutLine_A.Checked = True
