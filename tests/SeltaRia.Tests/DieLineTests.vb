@@ -141,10 +141,14 @@ Public Class DieLineTests
         fm.Button1.PerformClick()
         fm.Close()
         For Each kind In {New Object() {cuts, True}, New Object() {creases, False}}
-            Dim drawn = Lines(kind(1))
-            For Each line In CStr(kind(0)).Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
-                Assert.True(Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
-            Next
+            AssertCovered(Lines(kind(1)), kind(0))
+        Next
+    End Sub
+
+    ''' <summary>That the lines cover each line of the text, written x1,y1,x2,y2;….</summary>
+    Friend Shared Sub AssertCovered(drawn As List(Of Double()), text As String)
+        For Each line In text.Split({";"c}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.True(Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
         Next
     End Sub
 

@@ -156,10 +156,7 @@ Public Class OptionTests
         If layout <> "" Then CType(fm.Controls.Find(layout, True).Single(), RadioButton).Checked = True
         fm.Button1.PerformClick()
         fm.Close()
-        Dim drawn = DieLineTests.Lines(True, "裁切線").Concat(DieLineTests.Lines(False, "裁切線")).ToList()
-        For Each line In marks.Split(";"c)
-            Assert.True(DieLineTests.Covered(drawn, line.Split(","c).Select(Function(v) Val(v)).ToArray()), line)
-        Next
+        DieLineTests.AssertCovered(DieLineTests.Lines(True, "裁切線").Concat(DieLineTests.Lines(False, "裁切線")).ToList(), marks)
     End Sub
 
     ''' <summary>A lower edition hides the options it lacks and draws none of them: 3 has no bleed and dimensions, 2 no cut marks either; the added forms hide the same through 版本限制.</summary>
